@@ -1,0 +1,315 @@
+Namespace ViLibPMx8950
+Partial Public Module Mod_FG_ENUM_STRUCTURES
+
+    ''' <summary>
+    ''' Members carry no explicit values, so each one's value is its position counted from zero.
+    ''' _KI_COEFF_MEDC is 0 and _SW_PATCH_RANGE_NOT_IN_USE is 241. Inserting, removing or reordering
+    ''' a member renumbers every member after it. Blank lines do not count.
+    ''' </summary>
+    Public Enum enumFG_MEMIF_SYSTEM_REG As Integer
+        _KI_COEFF_MEDC
+        _KI_COEFF_LOWC
+        _KI_COEFF_HIGHC
+        _KI_CURR_LOWTH
+        _KI_CURR_HIGHTH
+        _KI_COEFF_PRED_EMPTY
+        _KI_COEFF_PRED_FULL
+        _CUTOFF_VOLTAGE
+        _SYSTEM_TERMINATION_CURRENT
+        _STBY_CURRENT
+        _TRIM_VB_OFFSET
+        _TRIM_VB_GAIN
+        _TRIM_VT_OFFSET
+        _TRIM_VT_GAIN
+        _TRIM_BID_OFFSET
+        _TRIM_BID_GAIN
+        _TRIM_USB_ID_OFFSET
+        _TRIM_USBID_GAIN
+        _TRIM_I_EXT_SENSE_OFFSET
+        _TRIM_I_EXT_GAIN
+        _TRIM_I_BATFET_OFFSET
+        ''' <summary>
+        ''' This placeholder holds its slot so that later members keep their indices. The number in
+        ''' the name is not the value: this member is 21, and _TRIM_I_BATFET_GAIN_NEG_CURRENT is 22.
+        ''' </summary>
+        _SYS_NOT_IN_USE_34
+        _TRIM_I_BATFET_GAIN_NEG_CURRENT
+        _TRIM_I_BATFET_GAIN_POS_CURRENT
+        _CUTOFF_DROOP_RESISTANCE
+        _MIN_CURRENT_UNLOADED
+        _OCV_MATCH_ALLOWED_DELTA
+        _TEMPERATURE_WAIT_TIME
+        _CURRENT_DELTA_MIN
+        _RSENSE_VALUE
+        _RTRACK_VALUE
+        _SLOPE_LIMITER
+        _SLOPE_LIMITER_COEFFICIENT
+        _MAXRSCHANGE
+        _MAXRSCHANGE_EXT
+        _MAXRSCHANGE_LOW_TEMP
+        _MAXRSCHANGE_LOW_TEMP_EXT
+        _TEMP_DIFF_TO_TRIGG_ESR_PULSE
+
+        _LEARNING_MIN_LOW_SOC
+        _LEARNING_MINIMUM_HI_SOC
+        _LEARNING_SUPPLEMENTAL_COUNTER
+        _CAPACITY_MAX_DECREASE
+        _CAPACITY_MAX_INCREASE
+        _THERMISTOR_C1_COEFF
+        _THERMISTOR_C2_COEFF
+        _THERMISTOR_C3_COEFF
+        ''' <summary>
+        ''' These three placeholders fill indices 46 to 48 so that _VOLTAGE_TOLERANCE stays at 49.
+        ''' </summary>
+        _SYS_NOT_IN_USE_76
+        _SYS_NOT_IN_USE_77
+        _SYS_NOT_IN_USE_78
+
+        _VOLTAGE_TOLERANCE
+        _SOC_SWEEP_DEC_VALUE
+        _SOC_SWEEP_DEC_VALUE_PREDICTION
+        _IRQ_DELTASOC_THRESHOLD
+        _JEITA_SOFT_COLD
+        _JEITA_SOFT_HOT
+        _JEITA_HARD_COLD
+        _JEITA_HARD_HOT
+        _IRQ_VOLT_MIN
+        _IRQ_SOC_MAX
+        _IRQ_SOC_MIN
+        _IRQ_VOLT_EMPTY
+
+        _OTG_SOC_MINIMUM
+        _ARECH_LOWSOC_THRESHOLD
+        _SYS_NOT_IN_USE_94
+        _SYS_NOT_IN_USE_95
+        _SYS_NOT_IN_USE_96
+
+
+        _BATTERY_ID_1
+        _BATTERY_ID_2
+        _BATTERY_ID_3
+        _BATTERY_ID_4
+        _BATTERY_ID_RECHECK_RANGE
+        _BID_TOLERANCE_RANGE1
+        _BID_TOLERANCE_RANGE2
+        _SYS_NOT_IN_USE_107
+        _SYS_NOT_IN_USE_108
+        _SYS_NOT_IN_USE_109
+
+        _USB_ID_CHANGE_IRQ_RANGE
+        _USB_ID_RECHECK_RANGE
+        _USBID_ACA_TOL
+        _USBID_DROOP_TOLERANCE
+        _USBID_FMODE_USB_TOL
+        _USBID_FMODE_UART_TOL
+
+        ''' <summary>
+        ''' These five placeholders fill indices 82 to 86 so that _BCL_LM_THRESHOLD stays at 87.
+        ''' </summary>
+        _SYS_NOT_IN_USE_121
+        _SYS_NOT_IN_USE_122
+        _SYS_NOT_IN_USE_123
+        _SYS_NOT_IN_USE_124
+        _SYS_NOT_IN_USE_125
+
+        _BCL_LM_THRESHOLD
+        _BCL_MH_THRESHOLD
+        _SYS_NOT_IN_USE_128
+        _SYS_NOT_IN_USE_129
+
+        _CYCLECOUNTER_LOWSOC
+        _CYCLECOUNTER_HISOC
+        _SYS_NOT_IN_USE_132
+        _SYS_NOT_IN_USE_133
+        _SYS_NOT_IN_USE_134
+        _SYS_NOT_IN_USE_135
+
+        _ENABLE_RSNS_PCB_GAIN_CORR
+        _SYS_NOT_IN_USE_138
+        _SYS_NOT_IN_USE_139
+        _SYS_NOT_IN_USE_140
+        _SYS_NOT_IN_USE_141
+        _SYS_NOT_IN_USE_142
+        _SYS_NOT_IN_USE_143
+        _SYS_NOT_IN_USE_144
+        _SYS_NOT_IN_USE_145
+        _SYS_NOT_IN_USE_146
+        _SYS_NOT_IN_USE_147
+        _SYS_NOT_IN_USE_148
+        _SYS_NOT_IN_USE_149
+        _SYS_NOT_IN_USE_150
+
+        _KI_COEFF_CHARGE
+        _SYS_NOT_IN_USE_153
+        _SYS_NOT_IN_USE_154
+        _SYS_NOT_IN_USE_155
+
+
+        _HYST_TEMPERATURE_ALERT
+        _CURRENT_I_TERM_QUAL
+        _CURRENT_HYST_OFFSET
+        _VOLTAGE_HYST_OFFSET
+        _MAH_TO_SOC_CONV_CS
+        _CURRENT_SUM_NORM
+        _SOC_SWYPE_START
+        _TMP_FRAC_SHIFT
+        _TMP_SCALE_COEFF
+        _ALERT_TMP_MAX
+        _ALERT_TMP_MIN
+        ''' <summary>
+        ''' The whole-register entries run from _SYS_CFG_1 (126) to _SW_PATCH (145). Entries whose
+        ''' names extend these register names start only after them, so _SYS_CFG_1_CURRENT_RANGE_SF
+        ''' is 146 rather than sitting next to _SYS_CFG_1.
+        ''' </summary>
+        _SYS_CFG_1
+        _SYS_CFG_2
+        _SYS_CFG_3
+        _SYS_CFG_4
+        _SYS_CFG_5
+        _FGALG_SYSCBITS_1
+        _FGALG_SYSCBITS_2
+        _ALERT_CFG
+        _CBITS_INPUT_FILTER
+        _CBITS_RMEAS_1
+        _CBITS_RMEAS_2
+        _SYS_CFG_6
+        _BID_CONFIG_1
+        _BID_CONFIG_2
+        _USBID_CONFIG
+        _BCL_CONFIG
+        _SYS_CFG_7
+        _SYS_CFG_8
+        _SYS_CFG_9
+        _SW_PATCH
+        ''' <summary>
+        ''' Entries from here to the end are grouped by the register name they extend and follow the
+        ''' order of the registers above. Moving a group changes the value of every entry after it.
+        ''' </summary>
+        _SYS_CFG_1_CURRENT_RANGE_SF
+        _SYS_CFG_1_USE_SYSTEM_RESTORE
+        _SYS_CFG_1_ENABLE_ESR_PULSE
+        _SYS_CFG_1_CYCLE_COUNTER_ENABLE
+        _SYS_CFG_1_LEARNING_ENABLE
+        _SYS_CFG_1_LEARNING_TERM_SOURCE
+        _SYS_CFG_2_EN_VBATT_OFFSET_CORRECTION
+        _SYS_CFG_2_EN_VBATT_GAIN_CORRECTION
+        _SYS_CFG_2_EN_VTHERM_OFFSET_CORRECTION
+        _SYS_CFG_2_EN_VTHERM_GAIN_CORRECTION
+        _SYS_CFG_2_EN_BATTID_OFFSET_CORRECTION
+        _SYS_CFG_2_EN_BATTID_GAIN_CORRECTION
+        _SYS_CFG_2_EN_USBID_OFFSET_CORRECTION
+        _SYS_CFG_2_EN_USBID_GAIN_CORRECTION
+        _SYS_CFG_3_EN_IBATT_OFFSET_CORRECTION
+        _SYS_CFG_3_EN_IBATT_GAIN_CORRECTION
+        _SYS_CFG_3_IBATT_SOURCE_IS_SENSE_RES
+        _SYS_CFG_3_PATCH_ISENSE_FALSE_NEGATIVE_READING
+        _SYS_CFG_3_ONCONNECT_RSTRACK_ATTEMPT_NUMBER
+        _SYS_CFG_3_USE_FIXED_MULTIPLIER_FOR_SLOPE
+        _SYS_CFG_3_STRETCH_BID_CRG_ASSERTION
+
+        _SYS_CFG_4_DISABLE_THERM_READINGS
+        _SYS_CFG_4_THERM_SENSING_EVERY_CYCLE_ALWAYS
+        _SYS_CFG_4_THERM_SENSING_EVERY_CYCLE_CHARGE
+        ''' <summary>
+        ''' The _RANGE_NOT_IN_USE entries hold positions like the _SYS_NOT_IN_USE ones. Removing
+        ''' this one would shift _SYS_CFG_5_GATE_TERM_WITH_TAPER from 171 to 170.
+        ''' </summary>
+        _SYS_CFG_4_RANGE_NOT_IN_USE
+        _SYS_CFG_5_GATE_TERM_WITH_TAPER
+        _SYS_CFG_5_ENABLE_I_TERMINATION_QUAL
+        _SYS_CFG_5_I_CUTOFF_USED_IN_ESTIMATE
+        _SYS_CFG_5_CUTOFF_MODE_SELECTION
+        _SYS_CFG_5_ON_CONNECTION_DISABLE_FAST
+        _SYS_CFG_5_CV_FROM_COMPARISON
+
+
+        _FGALG_SYSCBITS_1_USE_FULL_COMPENSATION
+        _FGALG_SYSCBITS_1_AUTOMATIC_RECHARGE_MASKING
+        _FGALG_SYSCBITS_1_DISABLE_VOLTAGE_MODE
+        _FGALG_SYSCBITS_1_CUTOFF_DROOP
+        _FGALG_SYSCBITS_1_ENABLE_I_CC
+        _FGALG_SYSCBITS_1_ENABLE_MONOTONIC_FILTER
+        _FGALG_SYSCBITS_1_CONTROLS_THE_ENABLE_OF_THE_SLOPE_LIMITER
+        _FGALG_SYSCBITS_1_SLOPE_DECIDE_SOURCE
+
+
+        _FGALG_SYSCBITS_2_ENABLE_TRACK_DROP
+        _FGALG_SYSCBITS_2_ENABLE_RSENSE_DROP
+        _FGALG_SYSCBITS_2_KI_RANGE_ENABLE_CHARGE
+        _FGALG_SYSCBITS_2_KI_RANGE_ENABLE_DISCHARGE
+
+        _FGALG_SYSCBITS_2_LEARNING_MODE2_USE_HISTORY
+        _FGALG_SYSCBITS_2_END_OF_SWYPE_OPTION
+        _FGALG_SYSCBITS_2_RANGE_NOT_IN_USE
+
+
+        _ALERT_CFG_IRQ_USE_VOLTAGE_HYST
+
+        _ALERT_CFG_EMPTY_FROM_VOLTAGE
+        _ALERT_CFG_EMPTY_FROM_SOC
+
+
+        _ALERT_CFG_DBG_DELTA_SOC_EVERY_CYCLE
+        _ALERT_CFG_INTERRUPT_AFTER_CONNECTION
+        _ALERT_CFG_USE_HYST_CORRECTED
+        _ALERT_CFG_ENABLE_HYST_FOR_ZERO_CURRENT_BATTERY_STATUS
+        _ALERT_CFG_SUPPLEMENTAL_DELAY
+
+        _CBITS_INPUT_FILTER_IF_VBATT_TAU
+        _CBITS_INPUT_FILTER_IF_IBATT_TAU
+        _CBITS_INPUT_FILTER_WEIGHTED_SUM_SHIFT
+
+        _CBITS_RMEAS_1_IMPTR_FAST_TIME_SHIFT
+        _CBITS_RMEAS_1_IMPTR_LONG_TIME_SHIFT
+
+        _CBITS_RMEAS_2_IMPTR_PULSE_COUNTER_SHIFT_CHARGE
+        _CBITS_RMEAS_2_IMPTR_PULSE_COUNTER_SHIFT_DISCHARGE
+
+
+        _SYS_CFG_6_FIRST_CONV_BIT_NUMBER
+        _SYS_CFG_6_LONG_CONVERSION_BIT_NUMBER
+        _SYS_CFG_6_SYNC_CONVERSION_BIT_NUMBER
+        _SYS_CFG_6_THERM_CONVERSION_BIT_NUMBER
+
+        _BID_CONFIG_1_BID_ACTIVE_PROFILES
+        _BID_CONFIG_1_BID_SMART_ACTIVE
+        _BID_CONFIG_1_BID_IDENTIFICATION_ENABLE
+        _BID_CONFIG_1_P1_RANGE
+        _BID_CONFIG_1_P2_RANGE
+        _BID_CONFIG_1_P3_RANGE
+        _BID_CONFIG_1_P4_RANGE
+
+        _BID_CONFIG_2_USE_SAME_BATTERY_CHECK
+        _BID_CONFIG_2_SMART_DEFAULT_SELECT
+        _BID_CONFIG_2_BID_PROFILE_FALLBACK_SELECT
+        _BID_CONFIG_2_DIGITAL_BATTERY_MISSING
+        _BID_CONFIG_2_ALLOW_ADC_CONVERSION_ON_IDENTIF_DISABLE
+        _BID_CONFIG_2_ALLOW_LOOPING_FOR_STABLE_VALUE
+
+        _USBID_CONFIG_DISABLE_USBID_DETECTION
+        _USBID_CONFIG_ALWAYS_UPDATE_USB_CONVERSION_VALUE
+        _USBID_CONFIG_USBID_DISABLE_DISCONNECT_DETECT
+        _USBID_CONFIG_USBID_DISCONNECT_DETECT_MODE_2
+        _USBID_CONFIG_USBID_DISABLE_USB_INHIBIT
+        _USBID_CONFIG_USBID_RANGE_NOT_IN_USE
+
+        _BCL_CONFIG_BCL_ENABLE
+        _BCL_CONFIG_BCL_FORCE_CHARGE_STATE
+        _BCL_CONFIG_BCL_CHARGE_FORCED_IS_HPM
+        _BCL_CONFIG_RANGE_NOT_IN_USE
+
+
+        _SW_PATCH_SW_PATCH_OCV_CORRECTION
+        _SW_PATCH_SW_PATCH_OCV_MODE
+
+        _SW_PATCH_SW_PATCH_ESR_ENABLE
+        _SW_PATCH_SW_PATCH_ESR_CUTOFF
+        _SW_PATCH_SW_PATCH_RSLOW_ENABLE
+        _SW_PATCH_SW_PATCH_CUTOFF_VOLTAGE_ENABLE
+        _SW_PATCH_SW_PATCH_VFULL_VOLTAGE_ENABLE
+
+        _SW_PATCH_RANGE_NOT_IN_USE
+    End Enum
+
+End Module
+End Namespace
