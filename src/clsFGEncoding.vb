@@ -102,6 +102,9 @@ Public Class clsFGEncoding
         BIDT8B
         THERM15B
         USBIDCONV15B
+        MHz_Freqs
+        Value_0to2
+        kOhm_Values
     End Enum
 
     '*************************************************************************
@@ -259,6 +262,9 @@ Public Class clsFGEncoding
                 DT8 = New clsFGEncoding.THERM15B
             Case clsFGEncoding.DataType.USBIDCONV15B
                 DT8 = New clsFGEncoding.USBIDCONV15B
+            ' These three are values of the half table, so they decode as HALF does.
+            Case clsFGEncoding.DataType.MHz_Freqs, clsFGEncoding.DataType.Value_0to2, clsFGEncoding.DataType.kOhm_Values
+                DT8 = New clsFGEncoding.HalfEncoding
             Case Else
                 DT8 = Nothing
         End Select
@@ -355,6 +361,9 @@ Public Class clsFGEncoding
                  clsFGEncoding.DataType.THERM15B, _
                  clsFGEncoding.DataType.USBIDCONV15B, _
                  clsFGEncoding.DataType.HALF, _
+                 clsFGEncoding.DataType.MHz_Freqs, _
+                 clsFGEncoding.DataType.Value_0to2, _
+                 clsFGEncoding.DataType.kOhm_Values, _
                  clsFGEncoding.DataType.USBIDT16B
                 ' Shift binds tighter than And in Visual Basic, so this is (lngIndex >> 8) And
                 ' &HFF.
@@ -418,7 +427,7 @@ Public Class clsFGEncoding
     ''' <remarks>
     ''' Get property returns number of bytes a datatype representation takes.
     ''' </remarks>
-    Public ReadOnly Property NumOfBytes(ByVal dt As DataType) As Integer
+    Default Public ReadOnly Property NumOfBytes(ByVal dt As DataType) As Integer
         'Return the number of bytes for the current type
         Get
             ' Builds a throw-away instance only to read ByteCount. Unknown types give 0, and

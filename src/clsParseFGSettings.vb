@@ -1492,7 +1492,7 @@ Public Class clsParseFGSettings
                     Dim eScratchpad As enumFG_MEMIF_SCRATCHPAD_REG = intRegisterEnumOffset
 
                     Select Case eScratchpad
-                        Case enumFG_MEMIF_SCRATCHPAD_REG._BATTERY_TEMPERATURE
+                        Case enumFG_MEMIF_SCRATCHPAD_REG._B_TEMPERATURE
                             objReturnResult = PM_FG_PARSE_B_TEMPERATURE(intRegisters, False)
                         Case enumFG_MEMIF_SCRATCHPAD_REG._BATTERY_SOC
                             objReturnResult = PM_FG_PARSE_BATTERY_SOC(intRegisters, False)
@@ -1502,7 +1502,7 @@ Public Class clsParseFGSettings
                             objReturnResult = PM_FG_PARSE_BID_DETECT_VALUE(intRegisters, False)
                         Case enumFG_MEMIF_SCRATCHPAD_REG._CC_SOC
                             objReturnResult = PM_FG_PARSE_CC_SOC(intRegisters, False)
-                        Case enumFG_MEMIF_SCRATCHPAD_REG._CURRENT_SHADOW_VALUE
+                        Case enumFG_MEMIF_SCRATCHPAD_REG._CURRENT_SHADOW
                             objReturnResult = PM_FG_PARSE_CURRENT_SHADOW(intRegisters, False)
                         Case enumFG_MEMIF_SCRATCHPAD_REG._IBATT_FILTERED
                             objReturnResult = PM_FG_PARSE_IBATT_FILTERED(intRegisters, False)
@@ -1889,7 +1889,7 @@ Public Class clsParseFGSettings
         ' Passing False for the special-case check lets PM_PARSE_FG_SRAM_OTP call this wrapper
         ' from its dispatch without recursing. Wrappers with multiplier 1.0 return the decoded
         ' number as is.
-        oResult = PM_PARSE_FG_SRAM_OTP(values, FG_SRAM_OTP_SELECT.SRAM_SCRATCHPAD, enumFG_MEMIF_SCRATCHPAD_REG._BATTERY_TEMPERATURE, False, 0, False)
+        oResult = PM_PARSE_FG_SRAM_OTP(values, FG_SRAM_OTP_SELECT.SRAM_SCRATCHPAD, enumFG_MEMIF_SCRATCHPAD_REG._B_TEMPERATURE, False, 0, False)
 
         Return PM_FG_PARSE_GetDoubleFromObject(oResult, 1.0)
 
@@ -1940,7 +1940,7 @@ Public Class clsParseFGSettings
 
     Public Function PM_FG_PARSE_BID_DETECT_ADDITIONAL_STATUS_BATTERY_ID_4P(values() As Integer, Optional echo As Boolean = False) As enumFG_BID_DETECT_ADDITIONAL_STATUS_BATTERY_ID_4P
         Dim oResult As Object
-        oResult = PM_PARSE_FG_SRAM_OTP(values, FG_SRAM_OTP_SELECT.SRAM_SCRATCHPAD, enumFG_MEMIF_SCRATCHPAD_REG._BID_DETECT_ADDITIONAL_BATTERY_ID_4P, False, 0, False)
+        oResult = PM_PARSE_FG_SRAM_OTP(values, FG_SRAM_OTP_SELECT.SRAM_SCRATCHPAD, enumFG_MEMIF_SCRATCHPAD_REG._BID_DETECT_ADDITIONAL_STATUS_BATTERY_ID_4P, False, 0, False)
 
         Try
             Select Case PM_FG_PARSE_GetIntegerFromObject(oResult)
@@ -2022,7 +2022,7 @@ Public Class clsParseFGSettings
 
     Public Function PM_FG_PARSE_CURRENT_SHADOW(values() As Integer, Optional echo As Boolean = False) As Double
         Dim oResult As Object
-        oResult = PM_PARSE_FG_SRAM_OTP(values, FG_SRAM_OTP_SELECT.SRAM_SCRATCHPAD, enumFG_MEMIF_SCRATCHPAD_REG._CURRENT_SHADOW_VALUE, False, 0, False)
+        oResult = PM_PARSE_FG_SRAM_OTP(values, FG_SRAM_OTP_SELECT.SRAM_SCRATCHPAD, enumFG_MEMIF_SCRATCHPAD_REG._CURRENT_SHADOW, False, 0, False)
 
         Return PM_FG_PARSE_GetDoubleFromObject(oResult, 1.0)
 
