@@ -1910,7 +1910,7 @@ Public Class clsParseFGSettings
     Public Function PM_FG_PARSE_BID_DETECT_ADDITIONAL_BATT_PERIPH_BATTERY_DETECTION_ERROR(values() As Integer, Optional echo As Boolean = False) As Boolean
         Dim oResult As Object
         Dim dblResult As Integer
-        oResult = PM_PARSE_FG_SRAM_OTP(values, FG_SRAM_OTP_SELECT.SRAM_SCRATCHPAD, enumFG_MEMIF_SCRATCHPAD_REG._BID_DETECT_ADDITIONAL_STATUS_BID_UNKNOWN, False, 0, False)
+        oResult = PM_PARSE_FG_SRAM_OTP(values, FG_SRAM_OTP_SELECT.SRAM_SCRATCHPAD, enumFG_MEMIF_SCRATCHPAD_REG._BID_DETECT_ADDITIONAL_STATUS_BID_UNKNOWN, False, SRAM_FIELD_NAMES.BID_DETECT_ADDITIONAL_STATUS_BID_UNKNOWN, False)
 
         dblResult = PM_FG_PARSE_GetIntegerFromObject(oResult)
 
@@ -1925,7 +1925,7 @@ Public Class clsParseFGSettings
     Public Function PM_FG_PARSE_BID_DETECT_ADDITIONAL_CURRENT(values() As Integer, Optional echo As Boolean = False) As enumFG_BID_DETECT_ADDITIONAL_CURRENT
         Dim oResult As Object
         Dim dblResult As Integer
-        oResult = PM_PARSE_FG_SRAM_OTP(values, FG_SRAM_OTP_SELECT.SRAM_SCRATCHPAD, enumFG_MEMIF_SCRATCHPAD_REG._BID_DETECT_ADDITIONAL_CURRENT, False, 0, False)
+        oResult = PM_PARSE_FG_SRAM_OTP(values, FG_SRAM_OTP_SELECT.SRAM_SCRATCHPAD, enumFG_MEMIF_SCRATCHPAD_REG._BID_DETECT_ADDITIONAL_CURRENT, False, SRAM_FIELD_NAMES.BID_DETECT_ADDITIONAL_CURRENT, False)
 
         dblResult = PM_FG_PARSE_GetIntegerFromObject(oResult)
 
@@ -1940,7 +1940,7 @@ Public Class clsParseFGSettings
 
     Public Function PM_FG_PARSE_BID_DETECT_ADDITIONAL_STATUS_BATTERY_ID_4P(values() As Integer, Optional echo As Boolean = False) As enumFG_BID_DETECT_ADDITIONAL_STATUS_BATTERY_ID_4P
         Dim oResult As Object
-        oResult = PM_PARSE_FG_SRAM_OTP(values, FG_SRAM_OTP_SELECT.SRAM_SCRATCHPAD, enumFG_MEMIF_SCRATCHPAD_REG._BID_DETECT_ADDITIONAL_STATUS_BATTERY_ID_4P, False, 0, False)
+        oResult = PM_PARSE_FG_SRAM_OTP(values, FG_SRAM_OTP_SELECT.SRAM_SCRATCHPAD, enumFG_MEMIF_SCRATCHPAD_REG._BID_DETECT_ADDITIONAL_STATUS_BATTERY_ID_4P, False, SRAM_FIELD_NAMES.BID_DETECT_ADDITIONAL_STATUS_BATTERY_ID_4P, False)
 
         Try
             Select Case PM_FG_PARSE_GetIntegerFromObject(oResult)
@@ -1966,7 +1966,7 @@ Public Class clsParseFGSettings
 
     Public Function PM_FG_PARSE_BID_DETECT_ADDITIONAL_STATUS_BID_SHORT(values() As Integer, Optional echo As Boolean = False) As Boolean
         Dim oResult As Object
-        oResult = PM_PARSE_FG_SRAM_OTP(values, FG_SRAM_OTP_SELECT.SRAM_SCRATCHPAD, enumFG_MEMIF_SCRATCHPAD_REG._BID_DETECT_ADDITIONAL_STATUS_BID_SHORT, False, 0, False)
+        oResult = PM_PARSE_FG_SRAM_OTP(values, FG_SRAM_OTP_SELECT.SRAM_SCRATCHPAD, enumFG_MEMIF_SCRATCHPAD_REG._BID_DETECT_ADDITIONAL_STATUS_BID_SHORT, False, SRAM_FIELD_NAMES.BID_DETECT_ADDITIONAL_STATUS_BID_SHORT, False)
 
         Dim dblResult As Integer
         dblResult = PM_FG_PARSE_GetIntegerFromObject(oResult)
@@ -1980,7 +1980,7 @@ Public Class clsParseFGSettings
     Public Function PM_FG_PARSE_BID_DETECT_ADDITIONAL_STATUS_BID_SMART(values() As Integer, Optional echo As Boolean = False) As Boolean
         Dim oResult As Object
         Dim dblResult As Integer
-        oResult = PM_PARSE_FG_SRAM_OTP(values, FG_SRAM_OTP_SELECT.SRAM_SCRATCHPAD, enumFG_MEMIF_SCRATCHPAD_REG._BID_DETECT_ADDITIONAL_STATUS_BID_SMART, False, 0, False)
+        oResult = PM_PARSE_FG_SRAM_OTP(values, FG_SRAM_OTP_SELECT.SRAM_SCRATCHPAD, enumFG_MEMIF_SCRATCHPAD_REG._BID_DETECT_ADDITIONAL_STATUS_BID_SMART, False, SRAM_FIELD_NAMES.BID_DETECT_ADDITIONAL_STATUS_BID_SMART, False)
 
         dblResult = PM_FG_PARSE_GetIntegerFromObject(oResult)
         If dblResult = 0 Then
@@ -1993,7 +1993,7 @@ Public Class clsParseFGSettings
     Public Function PM_FG_PARSE_BID_DETECT_ADDITIONAL_STATUS_BID_UNKNOWN(values() As Integer, Optional echo As Boolean = False) As Boolean
         Dim oResult As Object
         Dim dblResult As Integer
-        oResult = PM_PARSE_FG_SRAM_OTP(values, FG_SRAM_OTP_SELECT.SRAM_SCRATCHPAD, enumFG_MEMIF_SCRATCHPAD_REG._BID_DETECT_ADDITIONAL_STATUS_BID_UNKNOWN, False, 0, False)
+        oResult = PM_PARSE_FG_SRAM_OTP(values, FG_SRAM_OTP_SELECT.SRAM_SCRATCHPAD, enumFG_MEMIF_SCRATCHPAD_REG._BID_DETECT_ADDITIONAL_STATUS_BID_UNKNOWN, False, SRAM_FIELD_NAMES.BID_DETECT_ADDITIONAL_STATUS_BID_UNKNOWN, False)
 
         dblResult = PM_FG_PARSE_GetIntegerFromObject(oResult)
         If dblResult = 0 Then
@@ -2045,7 +2045,7 @@ Public Class clsParseFGSettings
 
     Public Function PM_FG_PARSE_RESTORE_BATTERY_INFO_STATUS_BATTERY_ID(values() As Integer, Optional echo As Boolean = False) As enumFG_RESTORE_BATTERY_INFO_STATUS_BATTERY_ID
         Dim oResult As Object
-        oResult = PM_PARSE_FG_SRAM_OTP(values, FG_SRAM_OTP_SELECT.SRAM_SCRATCHPAD, enumFG_MEMIF_SCRATCHPAD_REG._RESTORE_BATTERY_INFO_STATUS_BATTERY_ID, False, 0, False)
+        oResult = PM_PARSE_FG_SRAM_OTP(values, FG_SRAM_OTP_SELECT.SRAM_SCRATCHPAD, enumFG_MEMIF_SCRATCHPAD_REG._RESTORE_BATTERY_INFO_STATUS_BATTERY_ID, False, SRAM_FIELD_NAMES.LATEST_RESTORE_BATTERY_INFO_STATUS_BATTERY_ID, False)
 
         Try
             Select Case PM_FG_PARSE_GetIntegerFromObject(oResult)

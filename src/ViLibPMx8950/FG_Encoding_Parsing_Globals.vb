@@ -1,5 +1,5 @@
 Namespace ViLibPMx8950
-Module FG_Encoding_Parsing_Globals
+Public Module FG_Encoding_Parsing_Globals
     ''' --------------------------------------------------------------------------------
     ''' Global parsing and encoding state vars
     ''' --------------------------------------------------------------------------------
