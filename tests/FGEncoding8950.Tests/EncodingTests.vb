@@ -1,8 +1,3 @@
-Imports System.Globalization
-Imports System.Threading
-Imports Xunit
-Imports DT = FGEncoding8950.clsFGEncoding.DataType
-
 ''' <summary>
 ''' Jobs 1 to 4, 13 and 14: decoding, encoding, formatting, the half table, bit fields and the
 ''' code/value conversions, through the objects a caller gets from the library.

@@ -1,11 +1,3 @@
-Imports System.Globalization
-Imports System.IO
-Imports System.Threading
-Imports Xunit
-Imports FGEncoding8950.ViLibPMx8950
-Imports FGEncoding8950.ViLibPMx8950.Mod_FG_ENUM_STRUCTURES
-Imports SEL = FGEncoding8950.clsParseFGSettings.FG_SRAM_OTP_SELECT
-
 ''' <summary>
 ''' Jobs 5 to 12 and 15: the shipped register definitions, loaded the way a caller starts the
 ''' library, and dumps that the tests make.
