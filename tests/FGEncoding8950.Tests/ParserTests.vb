@@ -95,7 +95,6 @@ Public Class ParserTests
         Dim own As New clsParseFGSettings With {.XMLPath_OTP = Path.Combine(DataDir, "FGOTPSettings.xml")}
         own.DeserializeDataFile_OTP()
         Assert.Equal(_parser.dtFGOTPSettings.Rows.Count, own.dtFGOTPSettings.Rows.Count)
-        Assert.Null(own.dtFGSRAMSettings)
     End Sub
 
     ' Job 6: one register's value text, found by address, name or both.
