@@ -34,7 +34,7 @@ Public Class ParserTests
 
     <Fact>
     Public Sub Check_EveryRegisterMemberDecodes()
-        Dim sramSets = {Tuple.Create(GetType(enumFG_MEMIF_SYSTEM_REG), SEL.SRAM_SYSTEM, 192),
+        Dim registerSets = {Tuple.Create(GetType(enumFG_MEMIF_SYSTEM_REG), SEL.SRAM_SYSTEM, 192),
                         Tuple.Create(GetType(enumFG_MEMIF_BATTERY_REG), SEL.SRAM_PROFILE, 128),
                         Tuple.Create(GetType(enumFG_MEMIF_SCRATCHPAD_REG), SEL.SRAM_SCRATCHPAD, 192),
                         Tuple.Create(GetType(enumFG_MEMIF_SYSTEM_OTP_REG), SEL.OTP_SYSTEM, 1024),
@@ -44,7 +44,7 @@ Public Class ParserTests
                         Tuple.Create(GetType(enumFG_MEMIF_BATTERY_OTP), SEL.OTP_PROFILE4, 1024),
                         Tuple.Create(GetType(enumFG_MEMIF_CONST_UNMIRRORED), SEL.OTP_CONSTANTS, 256)}
         Dim failures As New List(Of String)
-        For Each s In sramSets
+        For Each s In registerSets
             Dim isSram = s.Item2 <= SEL.SRAM_SCRATCHPAD
             Dim listType = If(isSram, GetType(clsParseFGSettings.SRAM_FIELD_NAMES), GetType(clsParseFGSettings.OTP_FIELD_NAMES))
             Dim profile = If(s.Item2 >= SEL.OTP_PROFILE1 AndAlso s.Item2 <= SEL.OTP_PROFILE4, s.Item2 - SEL.OTP_PROFILE1 + 1, 0)
