@@ -341,9 +341,9 @@ Public Class clsFGEncoding
     ''' to pass into functions in this object.</remarks>
     Public Function GetDataArrayFromIndex(ByVal dt As DataType, _
                                      ByVal lngIndex As Long) As Integer()
-        ' Always returns four elements, little-endian: element 0 holds the lowest byte of the
-        ' index. Elements beyond the type's width stay 0. For SOC16, index 0x1234 gives 34 12
-        ' 00 00.
+        ' Always returns four elements, little-endian except for CSIR: element 0 holds the
+        ' lowest byte of the index. Elements beyond the type's width stay 0. For SOC16, index
+        ' 0x1234 gives 34 12 00 00.
         Dim intBytes(3) As Integer
 
         Select Case dt
@@ -407,11 +407,11 @@ Public Class clsFGEncoding
                 intBytes(1) = CInt(lngIndex >> 8 And &HFF)
                 intBytes(2) = CInt(lngIndex >> 16 And &HFF)
                 intBytes(3) = CInt(lngIndex >> 24 And &HFF)
-            ' CSIR is split low byte first like the other types. CSIRTYPE.GetValue reads
-            ' element 0 as the high byte.
+            ' CSIR is split high byte first, because CSIRTYPE.GetValue reads element 0 as the
+            ' high byte.
             Case clsFGEncoding.DataType.CSIR
-                intBytes(0) = CInt(lngIndex And &HFF)
-                intBytes(1) = CInt(lngIndex >> 8 And &HFF)
+                intBytes(0) = CInt(lngIndex >> 8 And &HFF)
+                intBytes(1) = CInt(lngIndex And &HFF)
             ' Types not listed here get only the low byte. These include NONE, TAU3BITS,
             ' TAU4BITS, BTHERMADC8B, BIDT8B, BIDCONV8B and BIDCONV16B.
             Case Else
@@ -578,7 +578,7 @@ Public Class clsFGEncoding
                 ' the fourth byte, which is where CalculateSOC looks for the sign. For -50%,
                 ' 8388607.5 rounds to 8388608, complemented it stays 0x800000, and the result
                 ' is 0x1800000.
-                If dblValue < 0 Then
+                If CLng(dblValue * (2 ^ intBitCount - 1) / 100) < 0 Then
                     lngIndexValue = CLng(Math.Abs(dblValue) * (2 ^ intBitCount - 1) / 100)
                     lngIndexValue = FGEncoding.TwosComplement(lngIndexValue, CByte(intBitCount))
                     lngIndexValue = lngIndexValue Or CLng(2 ^ intBitCount)
@@ -645,7 +645,7 @@ Public Class clsFGEncoding
                 ' A negative 15-bit value becomes its magnitude, complemented in 15 bits, with
                 ' bit 15 then set. -152.6 µV gives 0xFFFF, which CalculateBatteryVoltage reads
                 ' back as the same value.
-                If dblValue < 0 Then
+                If CLng(dblValue / dblLSB) < 0 Then
                     lngValue = CLng(Math.Abs(dblValue) / dblLSB)
                     lngValue = FGEncoding.TwosComplement(lngValue, CByte(intBitCount))
                     lngValue = lngValue Or CLng(2 ^ intBitCount)
@@ -1187,10 +1187,10 @@ Public Class clsFGEncoding
             dblLSB = (5 / (2 ^ 15))
             'BVOLTADC8B datatype provides the value in mV
             dblValue = dblValue / 1000
-            If dblValue < 0 Then
+            If CLng(dblValue / dblLSB) < 0 Then
                 lngValue = CLng(Math.Abs(dblValue) / dblLSB)
                 lngValue = FGEncoding.TwosComplement(lngValue, CByte(_bitCount))
-                lngValue = lngValue Or CLng(2 ^ _bitCount)
+                lngValue = lngValue Or CLng(2 ^ (_bitCount - 1))
             Else
                 ' Entries are in mV and are divided by 1000 first, so 2.441 mV gives 16. The
                 ' 7-bit mask wraps anything above 127 steps, about 19.38 mV.
@@ -1383,11 +1383,11 @@ Public Class clsFGEncoding
             Dim lngValue As Long
             dblLSB = ((5 / (2 ^ 15)) / 0.125)
             dblValue = dblValue / 1000
-            If dblValue < 0 Then
+            If CLng(dblValue / dblLSB) < 0 Then
                 lngValue = CLng(Math.Abs(dblValue) / dblLSB)
 
                 lngValue = FGEncoding.TwosComplement(lngValue, CByte(_bitCount))
-                lngValue = lngValue Or CLng(2 ^ _bitCount)
+                lngValue = lngValue Or CLng(2 ^ (_bitCount - 1))
             Else
                 ' Input is in mA. Positive codes are limited to 127 counts, about 155.0 mA,
                 ' and wrap beyond that.
@@ -1460,7 +1460,7 @@ Public Class clsFGEncoding
             dblLSB = 5 / (2 ^ _bitCount)
             ' A negative value becomes its magnitude, complemented in 15 bits, with bit 15
             ' then set. -152.6 µA encodes as 0xFFFF and reads back the same.
-            If dblValue < 0 Then
+            If CLng(dblValue / dblLSB) < 0 Then
                 lngValue = CLng(Math.Abs(dblValue) / dblLSB)
                 lngValue = FGEncoding.TwosComplement(lngValue, CByte(_bitCount))
                 lngValue = lngValue Or CLng(2 ^ _bitCount)
@@ -1532,7 +1532,7 @@ Public Class clsFGEncoding
             dblLSB = 5 / (2 ^ _bitCount)
             ' A negative value becomes its magnitude, complemented in 23 bits, with bit 23
             ' then set. -0.596 µA encodes as 0xFFFFFF.
-            If dblValue < 0 Then
+            If CLng(dblValue / dblLSB) < 0 Then
                 lngValue = CLng(Math.Abs(dblValue) / dblLSB)
                 lngValue = FGEncoding.TwosComplement(lngValue, CByte(_bitCount))
                 lngValue = lngValue Or CLng(2 ^ _bitCount)
@@ -1610,7 +1610,7 @@ Public Class clsFGEncoding
             dblLSB = 5 / (2 ^ _bitCount)
             ' Or 2^31 on a Long sets bit 31, giving a value up to 0xFFFFFFFF that
             ' GetDataArrayFromIndex splits into four bytes.
-            If dblValue < 0 Then
+            If CLng(dblValue / dblLSB) < 0 Then
                 lngValue = CLng(Math.Abs(dblValue) / dblLSB)
                 lngValue = FGEncoding.TwosComplement(lngValue, CByte(_bitCount))
                 lngValue = lngValue Or CLng(2 ^ _bitCount)
@@ -1715,8 +1715,9 @@ Public Class clsFGEncoding
         ''' <returns>Returns the new calculated value</returns>
         Public Function GetValue(ByVal bytes() As Byte) As Double Implements clsBadgerIF.IEncodingDataType.GetValue
 
-            ' BCURRDIFF8B and BCURRQH8B use the same one-byte scaling through this helper.
-            Return FGEncoding.CalculateCurrent15Bit(bytes(0))
+            ' BCURRDIFF8B and BCURRQH8B use the same one-byte scaling through this helper. It
+            ' gives amperes, and the unit is mA.
+            Return FGEncoding.CalculateCurrent15Bit(bytes(0)) * 1000
 
         End Function
 
@@ -1730,7 +1731,7 @@ Public Class clsFGEncoding
 
         Public Function GetIndexValue(ByVal dblValue As Double) As Long Implements clsBadgerIF.IEncodingDataType.GetIndexValue
 
-            GetIndexValue = FGEncoding.CalculateIndexValueForCurrent15Bit(dblValue)
+            GetIndexValue = FGEncoding.CalculateIndexValueForCurrent15Bit(dblValue / 1000)
 
         End Function
     End Class
@@ -1765,7 +1766,7 @@ Public Class clsFGEncoding
         End Property
         Public Function GetValue(ByVal bytes() As Byte) As Double Implements clsBadgerIF.IEncodingDataType.GetValue
 
-            Return FGEncoding.CalculateCurrent15Bit(bytes(0))
+            Return FGEncoding.CalculateCurrent15Bit(bytes(0)) * 1000
 
         End Function
 
@@ -1781,7 +1782,7 @@ Public Class clsFGEncoding
 
             Dim lngValue As Long
             ' CalculateIndexValueForCurrent15Bit returns Object, so CLng unboxes it.
-            lngValue = CLng(FGEncoding.CalculateIndexValueForCurrent15Bit(dblValue))
+            lngValue = CLng(FGEncoding.CalculateIndexValueForCurrent15Bit(dblValue / 1000))
             Return lngValue
 
         End Function
@@ -1817,7 +1818,7 @@ Public Class clsFGEncoding
         End Property
         Public Function GetValue(ByVal bytes() As Byte) As Double Implements clsBadgerIF.IEncodingDataType.GetValue
 
-            Return FGEncoding.CalculateCurrent15Bit(bytes(0))
+            Return FGEncoding.CalculateCurrent15Bit(bytes(0)) * 1000
 
         End Function
 
@@ -1834,7 +1835,7 @@ Public Class clsFGEncoding
             'we store the index for the value just requested, once the value is known (this class)
             'we can parse the correct raw value (Index) byte
             Dim lngValue As Long
-            lngValue = CLng(FGEncoding.CalculateIndexValueForCurrent15Bit(dblValue))
+            lngValue = CLng(FGEncoding.CalculateIndexValueForCurrent15Bit(dblValue / 1000))
             Return lngValue
 
         End Function
@@ -2372,6 +2373,11 @@ Public Class clsFGEncoding
             ' Math.Round with no mode uses banker's rounding, so a fraction exactly halfway
             ' between two mantissa steps goes to the even one.
             Mantissa = CInt(Math.Round(((((Math.Abs(dblValue)) - (2 ^ temp1)) * (2 ^ (temp1 * -1))) * (2 ^ 10)), 0))
+            ' A fraction that rounds up to 1024 steps carries into the exponent.
+            If Mantissa = 1024 Then
+                Mantissa = 0
+                Exponent = Exponent + 1
+            End If
             ' Dividing by the absolute value gives 1 or -1. The stored sign bit is the
             ' reverse: 0 for positive and 1 for negative.
             Sign = CInt(dblValue / Math.Abs(dblValue))
@@ -2561,7 +2567,7 @@ Public Class clsFGEncoding
         ''' <summary>
         ''' One class serves several linear signed one-byte encodings, with the LSB and unit
         ''' taken from the constructor. ByteCount stays 1 whatever bit count is passed. The bit
-        ''' count is read only by GetIndexValue, to place the sign.
+        ''' count is read only by GetIndexValue, to complement a negative value within it.
         ''' </summary>
         Private _bitCount As Integer = 8
         Private _unit As String = ""
@@ -2648,13 +2654,15 @@ Public Class clsFGEncoding
 
             Dim lngValue As Long
 
-            ' With bit count 7, a negative value is turned into its magnitude, complemented
-            ' within 7 bits, and bit 7 is then set. With LSB 39, -78 gives magnitude 2, then
-            ' 0x7E, then 0xFE, which GetValue reads back as -78.
-            If dblValue < 0 Then
+            ' A negative value is turned into its magnitude, complemented within the bit count,
+            ' and the bits from the bit count up to bit 7 are then set, so GetValue reads bit 7
+            ' as the sign. With LSB 39 and bit count 7, -78 gives magnitude 2, then 0x7E, then
+            ' 0xFE; with bit count 5, -1 count gives 0x1F, then 0xFF. A value that rounds to
+            ' zero counts takes the positive branch, so it gives 0.
+            If CLng(dblValue / _LSB) < 0 Then
                 lngValue = CLng(Math.Abs(dblValue) / _LSB)
                 lngValue = FGEncoding.TwosComplement(lngValue, CByte(_bitCount))
-                lngValue = lngValue Or CLng(2 ^ _bitCount)
+                lngValue = lngValue Or (&HFFL Xor CLng(2 ^ _bitCount - 1))
             Else
                 lngValue = CLng(dblValue / _LSB)
                 ' CLng rounds halves to even, so 58.5 / 39 = 1.5 gives 2. Positive results
@@ -2774,10 +2782,10 @@ Public Class clsFGEncoding
 
         Public Function GetIndexValue(ByVal dblValue As Double) As Long Implements clsBadgerIF.IEncodingDataType.GetIndexValue
             Dim lngValue As Long
-            If dblValue < 0 Then
+            If CLng(dblValue / _LSB) < 0 Then
                 lngValue = CLng(Math.Abs(dblValue) / _LSB)
                 lngValue = FGEncoding.TwosComplement(lngValue, CByte(_bitCount))
-                lngValue = lngValue Or CLng(2 ^ _bitCount)
+                lngValue = lngValue Or CLng(2 ^ (_bitCount - 1))
             Else
                 ' Positive entries above 127 counts, 1.2446 V, wrap through the 7-bit mask.
                 lngValue = CLng(dblValue / _LSB)
@@ -2894,11 +2902,11 @@ Public Class clsFGEncoding
             Dim lngValue As Long
             decLSB = _RBIAS / 4096
 
-            If dblValue < 0 Then
+            If CLng(dblValue / decLSB) < 0 Then
                 ' negative value
                 lngValue = CLng(Math.Abs(dblValue) / decLSB)
                 lngValue = FGEncoding.TwosComplement(lngValue, CByte(_bitCount))
-                lngValue = lngValue Or CLng(2 ^ _bitCount)
+                lngValue = lngValue Or CLng(2 ^ (_bitCount - 1))
             Else
                 ' positive value
                 lngValue = CLng(dblValue / decLSB)

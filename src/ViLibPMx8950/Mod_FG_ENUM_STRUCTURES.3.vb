@@ -184,7 +184,7 @@ Partial Public Module Mod_FG_ENUM_STRUCTURES
         _BCURRDIFF8B = 1
         _BCURRQH8B = 1
         _BCURRBCLTH8B = 1
-        _BTEMP8B = 2
+        _BTEMP8B = 1
         _BTEMP16B = 2
         _RES = 2
         _BCAP = 2

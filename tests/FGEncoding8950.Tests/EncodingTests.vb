@@ -36,6 +36,7 @@ Public Class EncodingTests
     <InlineData(DT.CSIR, New Byte() {&H12, &H34}, 4660.0)>
     <InlineData(DT.BIDT16B, New Byte() {0, &H7A}, 1.5)>
     <InlineData(DT.MHz_Freqs, New Byte() {0, &H7A}, 1.5)>
+    <InlineData(DT.BCURRUNL8B, New Byte() {255}, 38.909912109375)>
     Public Sub Decode_GivesTheValueOfEachEncoding(dt As DT, bytes() As Byte, expected As Double)
         Assert.Equal(expected, Decode(dt, bytes), 9)
     End Sub
@@ -61,14 +62,16 @@ Public Class EncodingTests
     <InlineData(DT.VOLTAGE, 2.5, &H4000)>
     <InlineData(DT.CURRENT, -0.000152587890625, &HFFFF)>
     <InlineData(DT.BVOLTCMP8B, 3.7, 123)>
-    <InlineData(DT.BVOLTADC8B, -2.44140625, &H1F0)>
+    <InlineData(DT.BVOLTADC8B, -2.44140625, &HF0)>
     <InlineData(DT.GENERIC39MV, -78.0, &HFE)>
+    <InlineData(DT.GENERIC39MV, -10.0, 0)>
+    <InlineData(DT.GENERIC67PERCENT, -0.67, &HFF)>
     <InlineData(DT.BTEMP8B, 242.0, 255)>
     <InlineData(DT.TAU4BITS, 399.346, 8)>
     <InlineData(DT.TAU4BITS, 399.0, 0)>
     <InlineData(DT.USBIDR12B, 8300.0, 1024)>
     <InlineData(DT.CSIR, 1234.0, &H1234)>
-    <InlineData(DT.BCURRDIFF8B, 0.0389, 255)>
+    <InlineData(DT.BCURRDIFF8B, 38.9, 255)>
     Public Sub Encode_GivesTheRegisterCode(dt As DT, value As Double, expected As Long)
         Assert.Equal(expected, CType(_enc.ReturnDataTypeObject(dt), clsBadgerIF.IEncodingDataType).GetIndexValue(value))
     End Sub
@@ -90,6 +93,8 @@ Public Class EncodingTests
         Assert.Equal(New Byte() {0, &H7A}, half.Double2Half(1.5))
         Assert.Equal(New Byte() {0, &H7C}, half.Double2Half(-1.0))
         Assert.Equal(CByte(&H7C), half.Byte1)
+        ' A fraction that rounds up to 1024 mantissa steps carries into the exponent.
+        Assert.Equal(New Byte() {0, &H80}, half.Double2Half(1.9999))
         Assert.Throws(Of OverflowException)(Function() half.Double2Half(0))
     End Sub
 
@@ -100,6 +105,7 @@ Public Class EncodingTests
         Assert.Equal(New String() {"-50.000002980232%", "-50.000002980232"}, _enc.GetValueGeneric(DT.SOC24S, &H1800000))
         Assert.Equal(New String() {"1.5000000000000000", "1.5000000000000000"}, _enc.GetValueGeneric(DT.kOhm_Values, &H7A00))
         Assert.Equal(New String() {"", ""}, _enc.GetValueGeneric(DT.NONE, 5))
+        Assert.Equal(New String() {"4660", "4660"}, _enc.GetValueGeneric(DT.CSIR, &H1234))
     End Sub
 
     <Fact>
