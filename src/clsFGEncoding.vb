@@ -16,9 +16,6 @@ Public Class clsFGEncoding
     '*************************************************************************
     Private Shared FGEncoding As clsFGEncoding
 
-    Private _byte0 As Long
-    Private _Result As Double
-
     '*************************************************************************
     ' Enums
     '*************************************************************************
@@ -148,128 +145,128 @@ Public Class clsFGEncoding
         ' never shared between callers of this method. NONE and any unlisted value give
         ' Nothing. The declared return type is Object, and callers cast it to
         ' IEncodingDataType.
-        Dim DT8 As IEncodingDataType
+        Dim objDataType As IEncodingDataType
         Select Case dt
             Case clsFGEncoding.DataType.SOC8
-                DT8 = New clsFGEncoding.SOC8
+                objDataType = New clsFGEncoding.SOC8
             Case clsFGEncoding.DataType.SOC16
-                DT8 = New clsFGEncoding.SOC16
+                objDataType = New clsFGEncoding.SOC16
             Case clsFGEncoding.DataType.SOC24
-                DT8 = New clsFGEncoding.SOC24
+                objDataType = New clsFGEncoding.SOC24
             Case clsFGEncoding.DataType.SOC24S
-                DT8 = New clsFGEncoding.SOC24S
+                objDataType = New clsFGEncoding.SOC24S
             Case clsFGEncoding.DataType.SOC28
-                DT8 = New clsFGEncoding.SOC28
+                objDataType = New clsFGEncoding.SOC28
             Case clsFGEncoding.DataType.VOLTAGE
-                DT8 = New clsFGEncoding.VOLTAGE
+                objDataType = New clsFGEncoding.VOLTAGE
             Case clsFGEncoding.DataType.VOLTAGES
-                DT8 = New clsFGEncoding.VOLTAGES
+                objDataType = New clsFGEncoding.VOLTAGES
 
                 '*************************************************************************
                 ' Generic Parsing Types
                 '*************************************************************************
             Case clsFGEncoding.DataType.BVOLTCMP8B
-                DT8 = New clsFGEncoding.BVOLTCMP8B
+                objDataType = New clsFGEncoding.BVOLTCMP8B
             Case clsFGEncoding.DataType.BVOLTLPB24B
-                DT8 = New clsFGEncoding.BVOLTLPB24B
+                objDataType = New clsFGEncoding.BVOLTLPB24B
             Case clsFGEncoding.DataType.BVOLTADC8B
-                DT8 = New clsFGEncoding.BVOLTADC8B
+                objDataType = New clsFGEncoding.BVOLTADC8B
             Case clsFGEncoding.DataType.BVOLTHYST8B
-                DT8 = New clsFGEncoding.BVOLTHYST8B
+                objDataType = New clsFGEncoding.BVOLTHYST8B
             Case clsFGEncoding.DataType.BTHERMADC8B
-                DT8 = New clsFGEncoding.BTHERMADC8B
+                objDataType = New clsFGEncoding.BTHERMADC8B
             Case clsFGEncoding.DataType.BCURRMADC8B
-                DT8 = New clsFGEncoding.BCURRMADC8B
+                objDataType = New clsFGEncoding.BCURRMADC8B
             Case clsFGEncoding.DataType.CURRENT
-                DT8 = New clsFGEncoding.CURRENT
+                objDataType = New clsFGEncoding.CURRENT
             Case clsFGEncoding.DataType.BCURRLP24B
-                DT8 = New clsFGEncoding.BCURRLP24B
+                objDataType = New clsFGEncoding.BCURRLP24B
             Case clsFGEncoding.DataType.BCURR32B
-                DT8 = New clsFGEncoding.BCURR32B
+                objDataType = New clsFGEncoding.BCURR32B
             Case clsFGEncoding.DataType.BCURR8B
-                DT8 = New clsFGEncoding.BCURR8B
+                objDataType = New clsFGEncoding.BCURR8B
             Case clsFGEncoding.DataType.BCURRUNL8B
-                DT8 = New clsFGEncoding.BCURRUNL8B
+                objDataType = New clsFGEncoding.BCURRUNL8B
             Case clsFGEncoding.DataType.BCURRDIFF8B
-                DT8 = New clsFGEncoding.BCURRDIFF8B
+                objDataType = New clsFGEncoding.BCURRDIFF8B
             Case clsFGEncoding.DataType.BCURRQH8B
-                DT8 = New clsFGEncoding.BCURRQH8B
+                objDataType = New clsFGEncoding.BCURRQH8B
             Case clsFGEncoding.DataType.BTEMP8B
-                DT8 = New clsFGEncoding.BTEMP8B
+                objDataType = New clsFGEncoding.BTEMP8B
             Case clsFGEncoding.DataType.BTEMP16B
-                DT8 = New clsFGEncoding.BTEMP16B
+                objDataType = New clsFGEncoding.BTEMP16B
             Case clsFGEncoding.DataType.RES
-                DT8 = New clsFGEncoding.RES
+                objDataType = New clsFGEncoding.RES
             Case clsFGEncoding.DataType.BCAP
-                DT8 = New clsFGEncoding.BCAP
+                objDataType = New clsFGEncoding.BCAP
             Case clsFGEncoding.DataType.UNS
-                DT8 = New clsFGEncoding.UNS
+                objDataType = New clsFGEncoding.UNS
             Case clsFGEncoding.DataType.UNS2B
-                DT8 = New clsFGEncoding.UNS2B
+                objDataType = New clsFGEncoding.UNS2B
             Case clsFGEncoding.DataType.HALF
-                DT8 = New clsFGEncoding.HalfEncoding
+                objDataType = New clsFGEncoding.HalfEncoding
             Case clsFGEncoding.DataType.TAU3BITS
-                DT8 = New clsFGEncoding.TAU3
+                objDataType = New clsFGEncoding.TAU3
             Case clsFGEncoding.DataType.TAU4BITS
-                DT8 = New clsFGEncoding.TAU4
+                objDataType = New clsFGEncoding.TAU4
             Case clsFGEncoding.DataType.GENERIC39MV
                 ' The GENERIC types differ only in the bit count, LSB and unit passed here.
                 ' All of them occupy one byte.
-                DT8 = New clsFGEncoding.GENERICENCODING(7, 39.0, "mV")
+                objDataType = New clsFGEncoding.GENERICENCODING(7, 39.0, "mV")
             Case clsFGEncoding.DataType.GENERIC39MA
-                DT8 = New clsFGEncoding.GENERICENCODING(7, 39, "mA")
+                objDataType = New clsFGEncoding.GENERICENCODING(7, 39, "mA")
             Case clsFGEncoding.DataType.GENERIC67PERCENT
-                DT8 = New clsFGEncoding.GENERICENCODING(5, 0.67, "%")
+                objDataType = New clsFGEncoding.GENERICENCODING(5, 0.67, "%")
             Case clsFGEncoding.DataType.GENERIC48PERCENT
-                DT8 = New clsFGEncoding.GENERICENCODING(7, 0.48, "%")
+                objDataType = New clsFGEncoding.GENERICENCODING(7, 0.48, "%")
             Case clsFGEncoding.DataType.GENERIC9765MA
-                DT8 = New clsFGEncoding.GENERICENCODING(3, 9.765, "mA")
+                objDataType = New clsFGEncoding.GENERICENCODING(3, 9.765, "mA")
             Case clsFGEncoding.DataType.GENERIC04PERCENT
-                DT8 = New clsFGEncoding.GENERICENCODING(5, 0.4, "%")
+                objDataType = New clsFGEncoding.GENERICENCODING(5, 0.4, "%")
             Case clsFGEncoding.DataType.BIDV8B
-                DT8 = New clsFGEncoding.BIDV8B
+                objDataType = New clsFGEncoding.BIDV8B
             ' BIDT8B is given the BIDV8B scaling of 0.0098 V per count.
             Case clsFGEncoding.DataType.BIDT8B
-                DT8 = New clsFGEncoding.BIDV8B
+                objDataType = New clsFGEncoding.BIDV8B
             ' BIDT16B is decoded here as a plain half value. The BIDT16B class, which
             ' multiplies by a range byte, is not an IEncodingDataType and is not created by
             ' this method.
             Case clsFGEncoding.DataType.BIDT16B
-                DT8 = New clsFGEncoding.HalfEncoding
+                objDataType = New clsFGEncoding.HalfEncoding
             Case clsFGEncoding.DataType.BIDC8B
-                DT8 = New clsFGEncoding.BIDC8B
+                objDataType = New clsFGEncoding.BIDC8B
             Case clsFGEncoding.DataType.USBIDOFF8B
-                DT8 = New clsFGEncoding.USBIDOFF8B
+                objDataType = New clsFGEncoding.USBIDOFF8B
             Case clsFGEncoding.DataType.USBIDR12B
-                DT8 = New clsFGEncoding.USBIDR12B
+                objDataType = New clsFGEncoding.USBIDR12B
             Case clsFGEncoding.DataType.USBIDT12B
-                DT8 = New clsFGEncoding.USBIDT12B
+                objDataType = New clsFGEncoding.USBIDT12B
             Case clsFGEncoding.DataType.BCURRBCLTH8B
-                DT8 = New clsFGEncoding.BCURRBCLTH8B
+                objDataType = New clsFGEncoding.BCURRBCLTH8B
             Case clsFGEncoding.DataType.CSIR
-                DT8 = New clsFGEncoding.CSIRTYPE
+                objDataType = New clsFGEncoding.CSIRTYPE
             Case clsFGEncoding.DataType.GENERICGAINPERCENT
-                DT8 = New clsFGEncoding.GENERICENCODING(7, 0.251969, "%")
+                objDataType = New clsFGEncoding.GENERICENCODING(7, 0.251969, "%")
             Case clsFGEncoding.DataType.BTEMPHYST8B
-                DT8 = New clsFGEncoding.BTEMPHYST8B
+                objDataType = New clsFGEncoding.BTEMPHYST8B
             Case clsFGEncoding.DataType.USBIDT16B
-                DT8 = New clsFGEncoding.USBIDT16B
+                objDataType = New clsFGEncoding.USBIDT16B
             Case clsFGEncoding.DataType.BIDCONV8B
-                DT8 = New clsFGEncoding.BIDCONV8B
+                objDataType = New clsFGEncoding.BIDCONV8B
             Case clsFGEncoding.DataType.BIDCONV16B
-                DT8 = New clsFGEncoding.BIDCONV16B
+                objDataType = New clsFGEncoding.BIDCONV16B
             Case clsFGEncoding.DataType.THERM15B
-                DT8 = New clsFGEncoding.THERM15B
+                objDataType = New clsFGEncoding.THERM15B
             Case clsFGEncoding.DataType.USBIDCONV15B
-                DT8 = New clsFGEncoding.USBIDCONV15B
+                objDataType = New clsFGEncoding.USBIDCONV15B
             ' These three are values of the half table, so they decode as HALF does.
             Case clsFGEncoding.DataType.MHz_Freqs, clsFGEncoding.DataType.Value_0to2, clsFGEncoding.DataType.kOhm_Values
-                DT8 = New clsFGEncoding.HalfEncoding
+                objDataType = New clsFGEncoding.HalfEncoding
             Case Else
-                DT8 = Nothing
+                objDataType = Nothing
         End Select
 
-        Return DT8
+        Return objDataType
 
     End Function
 
@@ -289,39 +286,37 @@ Public Class clsFGEncoding
 
         ' Returns two strings. Element 0 is the formatted value followed by its unit, and
         ' element 1 is the formatted value alone. An unknown type gives two empty strings.
-        Dim objGenericEncoding As clsFGEncoding = clsFGEncoding.GetFGEncoding
         Dim strRetArr(1) As String
         Dim intByteArr() As Integer
-        Dim intBytes() As Byte
+        Dim byteArr() As Byte
         Dim intSize As Integer
-        Dim Datatype As IEncodingDataType
-        Dim strCurrentDT As String
+        Dim objDataType As IEncodingDataType
         ' Instead of a string with all values we pass an array of byte we will get
         ' a Fixed length Byte array with a size depending on the number of bytes in 
         ' the datatye. For 39mv this will be one byte for 16 bit four bytes
 
         intByteArr = GetDataArrayFromIndex(dt, lngIndex)
-        ' GetDataArrayFromIndex always returns four elements, so intBytes has four bytes, and
+        ' GetDataArrayFromIndex always returns four elements, so byteArr has four bytes, and
         ' those beyond the type's width are zero. Each element is already masked to 0-255, so
         ' CByte cannot overflow.
         intSize = intByteArr.Count
-        ReDim intBytes(intSize - 1)
+        ReDim byteArr(intSize - 1)
         Dim intByteCount As Integer
         For intByteCount = 0 To (intSize - 1)
-            intBytes(intByteCount) = CByte(intByteArr(intByteCount))
+            byteArr(intByteCount) = CByte(intByteArr(intByteCount))
         Next
-        Datatype = ReturnDataTypeObject(dt)
-        If Datatype Is Nothing Then
+        objDataType = ReturnDataTypeObject(dt)
+        If objDataType Is Nothing Then
             strRetArr(0) = ""
             strRetArr(1) = ""
         Else
             ' Get the formatstring from the object
-            Dim strformatString1 As String = Datatype.FormatString
-            Dim strUnit As String = Datatype.Unit
+            Dim strFormatString As String = objDataType.FormatString
+            Dim strUnit As String = objDataType.Unit
             Dim strValue As String
             ' Format applies the type's custom numeric pattern, for example "0.00000000" for
             ' eight decimals, and uses the current culture's decimal separator.
-            strValue = Format(Datatype.GetValue(intBytes), strformatString1)
+            strValue = Format(objDataType.GetValue(byteArr), strFormatString)
             strRetArr(0) = strValue & strUnit
             strRetArr(1) = strValue
         End If
@@ -432,12 +427,12 @@ Public Class clsFGEncoding
         Get
             ' Builds a throw-away instance only to read ByteCount. Unknown types give 0, and
             ' the GENERIC types report 1.
-            Dim DT8 As IEncodingDataType
-            DT8 = CType(ReturnDataTypeObject(dt), IEncodingDataType)
-            If DT8 Is Nothing Then
+            Dim objDataType As IEncodingDataType
+            objDataType = CType(ReturnDataTypeObject(dt), IEncodingDataType)
+            If objDataType Is Nothing Then
                 Return 0
             Else
-                Return DT8.ByteCount
+                Return objDataType.ByteCount
             End If
         End Get
     End Property
@@ -480,13 +475,13 @@ Public Class clsFGEncoding
     ''' and byteBitCount sets the scale only. For 8 bits, 255 gives 100 and 128 gives 50.196.
     ''' </summary>
     Private Function CalculateSOC(ByVal byteBitCount As Byte, ByVal byte0 As Byte) As Double
-        Dim intResult As Double
+        Dim dblResult As Double
         Dim rawValue As Long
         rawValue = byte0
 
-        intResult = CDbl(rawValue * (100 / (2 ^ byteBitCount - 1)))
+        dblResult = rawValue * (100 / (2 ^ byteBitCount - 1))
 
-        Return intResult
+        Return dblResult
 
     End Function
 
@@ -495,14 +490,14 @@ Public Class clsFGEncoding
                                   ByVal byte0 As Byte, _
                                   ByVal byte1 As Byte) As Double
 
-        Dim intResult As Double
+        Dim dblResult As Double
         Dim rawValue As Long
 
         ' byte0 is the low byte. With 16 bits, 0xFFFF gives 100% and 0x8000 gives about
         ' 50.0008%.
         rawValue = CLng(byte1) << 8 Or CLng(byte0)
-        intResult = CDbl(rawValue * (100 / (2 ^ byteBitCount - 1)))
-        Return intResult
+        dblResult = rawValue * (100 / (2 ^ byteBitCount - 1))
+        Return dblResult
 
     End Function
 
@@ -514,7 +509,7 @@ Public Class clsFGEncoding
                                   ByVal byte1 As Byte, _
                                   ByVal byte2 As Byte, _
                                   ByVal byte3 As Byte) As Double
-        Dim intResult As Double
+        Dim dblResult As Double
         Dim rawValue As Long
         Dim head, head1, SOCH, SOCM, SOCL As Long
         Dim intSign As Integer
@@ -535,13 +530,13 @@ Public Class clsFGEncoding
                 rawValue = SOCH << 16 Or SOCM << 8 Or SOCL
                 '************************
                 If intSign = 0 Then  'positive value
-                    intResult = CDbl(rawValue * CDbl(100 / (2 ^ byteBitCount - 1)))
+                    dblResult = rawValue * (100 / (2 ^ byteBitCount - 1))
                 Else 'negative value
                     ' For a negative value, TwosComplement over 24 bits gives the magnitude.
                     ' Bytes 00 00 80 01 give magnitude 0x800000 and read as about
                     ' -50.0000003%.
                     rawValue = FGEncoding.TwosComplement(rawValue, byteBitCount)
-                    intResult = CDbl(rawValue * CDbl(100 / (2 ^ byteBitCount - 1)) * -1)
+                    dblResult = rawValue * (100 / (2 ^ byteBitCount - 1)) * -1
                 End If
 
             Case 28
@@ -549,9 +544,9 @@ Public Class clsFGEncoding
                 ' bits are dropped and the value cannot be negative. 0x0FFFFFFF reads 100%.
                 head1 = head And &HF
                 rawValue = head1 << 24 Or SOCH << 16 Or SOCM << 8 Or SOCL 'SOC bytes
-                intResult = CDbl(rawValue * (100 / (2 ^ byteBitCount - 1)))
+                dblResult = rawValue * (100 / (2 ^ byteBitCount - 1))
         End Select
-        Return intResult
+        Return dblResult
 
     End Function
 
@@ -686,10 +681,10 @@ Public Class clsFGEncoding
         Dim dblCurrent As Double
         Dim dblLSB As Double
         Dim rawValue As Long
-        dblLSB = CDbl(5 / 2 ^ 15)
+        dblLSB = 5 / 2 ^ 15
 
         rawValue = CLng(byteValue)
-        dblCurrent = CDbl(rawValue * dblLSB)
+        dblCurrent = rawValue * dblLSB
 
         Return dblCurrent
 
@@ -1101,7 +1096,7 @@ Public Class clsFGEncoding
 
             dblLSB = 5 / (2 ^ _bitCount)
 
-            dblResult = CDbl(rawValue * dblLSB)
+            dblResult = rawValue * dblLSB
             Return dblResult
 
         End Function
@@ -1435,12 +1430,12 @@ Public Class clsFGEncoding
             ' here.
             sign = CInt(MSB1 And &H80)
             If sign = 0 Then
-                Result = CDbl(rawValue * dblLSB)
+                Result = rawValue * dblLSB
             Else
                 ' 0xFFFF gives magnitude 1 and reads -152.6 µA. 0x8000 gives magnitude 0x8000
                 ' and reads -5 A.
                 rawValue = FGEncoding.TwosComplement(rawValue, CByte(_bitCount))
-                Result = CDbl(rawValue * dblLSB * -1)
+                Result = rawValue * dblLSB * -1
             End If
 
             Return Result
@@ -1509,10 +1504,10 @@ Public Class clsFGEncoding
             sign = CInt((MSB2 And &H80) / (&H80))
 
             If sign = 0 Then
-                Result = CDbl(rawValue * dblLSB)
+                Result = rawValue * dblLSB
             Else
                 rawValue = FGEncoding.TwosComplement(rawValue, CByte(_bitCount))
-                Result = CDbl(rawValue * dblLSB * -1)
+                Result = rawValue * dblLSB * -1
             End If
 
             Return Result
@@ -1587,10 +1582,10 @@ Public Class clsFGEncoding
             sign = CInt((MSB3 And &H80) / (&H80))
 
             If sign = 0 Then
-                Result = CDbl(rawValue * dblLSB)
+                Result = rawValue * dblLSB
             Else
                 rawValue = FGEncoding.TwosComplement(rawValue, CByte(_bitCount))
-                Result = CDbl(rawValue * dblLSB * -1)
+                Result = rawValue * dblLSB * -1
             End If
             Return Result
         End Function
@@ -1645,18 +1640,16 @@ Public Class clsFGEncoding
         Public Function GetValue(ByVal bytes() As Byte) As Double Implements clsBadgerIF.IEncodingDataType.GetValue
             Dim dblLSB As Double
             Dim rawValue As Long
-            Dim byteBitCount As Byte
             Dim Result As Double
             Dim MSB0 As Long
 
             MSB0 = CLng(bytes(0))
-            byteBitCount = 8
             ' Unsigned byte with an LSB of 5 / 2^9 A, 9.766 mA. 255 reads about 2.490 A.
             dblLSB = 5 / (2 ^ 9)
 
             rawValue = MSB0
 
-            Result = CDbl(rawValue * dblLSB)
+            Result = rawValue * dblLSB
 
             Return Result
         End Function
@@ -1914,7 +1907,7 @@ Public Class clsFGEncoding
             End Get
         End Property
         Public Function GetValue(ByVal bytes() As Byte) As Double Implements clsBadgerIF.IEncodingDataType.GetValue
-            Dim LSB, dblLSB As Double
+            Dim dblLSB As Double
             Dim MSB0, MSB1, rawValue As Long
             Dim dblValue As Double
             MSB0 = CLng(bytes(0))
@@ -2038,8 +2031,6 @@ Public Class clsFGEncoding
             MSB0 = CLng(bytes(0))
             MSB1 = CLng(bytes(1))
             'how many bytes
-            Dim byteBitCount As Byte
-            byteBitCount = 8
             'product specific value! changes with each device type
             dblLSB = 0.001
             ' 0.001 Ah per count, unsigned, low byte first. 0x0BB8 (3000) reads 3.0 Ah, and
@@ -2356,23 +2347,21 @@ Public Class clsFGEncoding
         Public Function Double2Half(ByVal dblValue As Double) As Byte()
 
             Dim logValue As Double
-            Dim MantissaValue As Double
-            Dim N As Double
+            Dim N As Integer
             Dim Exponent As Integer
             Dim Sign As Integer
             Dim byte0 As Byte
             Dim byte1 As Byte
             Dim aByte() As Byte
             Dim Mantissa As Integer
-            Dim temp1 As Integer
             ' A zero input gives a logarithm of negative infinity, and CInt of that throws
             ' OverflowException. Zero cannot be encoded by this function.
             logValue = Math.Log(Math.Abs(dblValue), 2)
-            temp1 = CInt(Int(logValue))
-            Exponent = temp1 + 15
+            N = CInt(Int(logValue))
+            Exponent = N + 15
             ' Math.Round with no mode uses banker's rounding, so a fraction exactly halfway
             ' between two mantissa steps goes to the even one.
-            Mantissa = CInt(Math.Round(((((Math.Abs(dblValue)) - (2 ^ temp1)) * (2 ^ (temp1 * -1))) * (2 ^ 10)), 0))
+            Mantissa = CInt(Math.Round(((((Math.Abs(dblValue)) - (2 ^ N)) * (2 ^ (N * -1))) * (2 ^ 10)), 0))
             ' A fraction that rounds up to 1024 steps carries into the exponent.
             If Mantissa = 1024 Then
                 Mantissa = 0
@@ -2381,7 +2370,6 @@ Public Class clsFGEncoding
             ' Dividing by the absolute value gives 1 or -1. The stored sign bit is the
             ' reverse: 0 for positive and 1 for negative.
             Sign = CInt(dblValue / Math.Abs(dblValue))
-            MantissaValue = Math.Pow(2, temp1)
             If (Sign = 1) Then
                 Sign = 0
             ElseIf (Sign = -1) Then
@@ -2695,16 +2683,14 @@ Public Class clsFGEncoding
             End Get
         End Property
         Public Function GetValue(ByVal bytes() As Byte) As Double Implements clsBadgerIF.IEncodingDataType.GetValue
-            Dim srawValueByte As Long
+            Dim rawValue As Long
             Dim dblResult As Double
-            Dim byteBitCount As Byte
 
             'Battery voltage value is linearly scaled
-            srawValueByte = CLng(bytes(0))
-            byteBitCount = 8
+            rawValue = CLng(bytes(0))
 
             ' Unsigned, 0.0098 V per count, so 255 reads 2.499 V. Also used for BIDT8B.
-            dblResult = CDbl(srawValueByte * _LSB)
+            dblResult = rawValue * _LSB
             Return dblResult
         End Function
 
@@ -2942,9 +2928,7 @@ Public Class clsFGEncoding
 
             Dim rawValue As Long
             Dim dblResult As Double
-            Dim byteBitCount As Byte
             rawValue = CLng(bytes(0))
-            byteBitCount = 8
 
             ' Unsigned, 9.76 mA per count, so 255 reads 2488.8 mA.
             dblResult = rawValue * _LSB
@@ -2998,11 +2982,9 @@ Public Class clsFGEncoding
             'Universal SENSE
             Dim rawValue, MSB0, MSB1 As Long
             Dim dblResult As Double
-            Dim sign As Integer
 
             MSB0 = CLng(bytes(0))
             MSB1 = CLng(bytes(1))
-            sign = 0
 
             'only take 12 bits and leave the upper nibble behind
             MSB1 = MSB1 And &HF
@@ -3012,7 +2994,7 @@ Public Class clsFGEncoding
             ' Divider formula: R = raw × 24900 / (4096 − raw). The 12-bit mask keeps raw at
             ' 4095 or below, so the denominator is at least 1. 2048 reads 24900 ohms, 1024
             ' reads 8300 ohms, and 4095 reads 101,965,500 ohms.
-            dblResult = CDbl((rawValue * 24900) / (4096 - rawValue))
+            dblResult = (rawValue * 24900) / (4096 - rawValue)
 
             'return units in ohms
             Return dblResult
@@ -3069,14 +3051,12 @@ Public Class clsFGEncoding
         End Property
         Public Function GetValue(ByVal bytes() As Byte) As Double Implements clsBadgerIF.IEncodingDataType.GetValue
             'used in Ext Therm
-            Dim byteBitCount As Byte
             Dim dblResult As Double
             Dim rawValue, MSB0, MSB1 As Long
 
             MSB0 = CLng(bytes(0))
             MSB1 = CLng(bytes(1))
 
-            byteBitCount = 8
 
             'only take 12 bits and leave the upper nibble behind
             MSB1 = MSB1 And &HF
@@ -3137,14 +3117,12 @@ Public Class clsFGEncoding
         End Property
         Public Function GetValue(ByVal bytes() As Byte) As Double Implements clsBadgerIF.IEncodingDataType.GetValue
             'used in Ext Therm
-            Dim byteBitCount As Byte
             Dim dblResult As Double
             Dim rawValue, MSB0, MSB1 As Long
 
             MSB0 = CLng(bytes(0))
             MSB1 = CLng(bytes(1))
 
-            byteBitCount = 8
 
             'only take 16 bits 
             MSB1 = MSB1 And &HFF
@@ -3224,7 +3202,7 @@ Public Class clsFGEncoding
             ' The decimal digits of the entered value are read as hex digits, so 1234 becomes
             ' 0x1234, or 4660. Because the input is a Double, the digits A to F cannot be
             ' entered this way.
-            dblValue = CDbl(Val("&h" & dblValue.ToString))
+            dblValue = Val("&h" & dblValue.ToString)
 
             lngValue = CLng(dblValue / dblLSB)
 
@@ -3364,14 +3342,12 @@ Public Class clsFGEncoding
         End Property
         Public Function GetValue(ByVal bytes() As Byte) As Double Implements clsBadgerIF.IEncodingDataType.GetValue
             'used in Ext Therm 
-            Dim byteBitCount As Byte
             Dim dblResult As Double
             Dim rawValue, MSB0, MSB1 As Long
 
             MSB0 = CLng(bytes(0))
             MSB1 = CLng(bytes(1))
 
-            byteBitCount = 8
 
             MSB1 = MSB1 And &HFF
 
@@ -3427,14 +3403,12 @@ Public Class clsFGEncoding
         End Property
         Public Function GetValue(ByVal bytes() As Byte) As Double Implements clsBadgerIF.IEncodingDataType.GetValue
             'used in Ext Therm 
-            Dim byteBitCount As Byte
             Dim dblResult As Double
             Dim rawValue, MSB0, MSB1 As Long
 
             MSB0 = CLng(bytes(0))
             MSB1 = CLng(bytes(1))
 
-            byteBitCount = 8
 
             MSB1 = MSB1 And &HFF
             rawValue = MSB1 << 8 Or MSB0
