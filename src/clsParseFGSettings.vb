@@ -1,4 +1,3 @@
-Imports Microsoft.Win32
 Imports System.Data
 Imports FGEncoding8950.ViLibPMx8950.Mod_FG_ENUM_STRUCTURES
 
@@ -817,9 +816,9 @@ Public Class clsParseFGSettings
     Private Function GetDataTypeFromName(strEnType As String) As clsFGEncoding.DataType
         Dim enData As clsFGEncoding.DataType = clsFGEncoding.DataType.NONE
 
-        For Each temp As clsFGEncoding.DataType In System.Enum.GetValues(GetType(clsFGEncoding.DataType))
-            If temp.ToString = strEnType Then
-                enData = temp
+        For Each dtValue As clsFGEncoding.DataType In System.Enum.GetValues(GetType(clsFGEncoding.DataType))
+            If dtValue.ToString = strEnType Then
+                enData = dtValue
                 Exit For
             End If
         Next
@@ -978,9 +977,9 @@ Public Class clsParseFGSettings
                     Dim retValue As clsHalfEncodingSearch.SearchValue = _objEncodingSearch.SearchHalfValues(dblTextValue, enEncodingSelect)
                     lngIndex = retValue.Index
                 Case Else
-                    Dim myobj As Object = _FGEncoding.ReturnDataTypeObject(enEncodingSelect)
+                    Dim objDataType As Object = _FGEncoding.ReturnDataTypeObject(enEncodingSelect)
                     If enEncodingSelect <> clsFGEncoding.DataType.NONE Then
-                        lngIndex = myobj.GetIndexValue(dblTextValue)
+                        lngIndex = objDataType.GetIndexValue(dblTextValue)
                     Else
                         ' NONE gives -1, which Hex renders as sixteen F digits for an Int64.
                         lngIndex = -1
@@ -1068,7 +1067,6 @@ Public Class clsParseFGSettings
                 For i As Integer = 0 To drResults.Count - 1
 
                     Dim strRegisterHex As String = drResults(i).Item("Register")
-                    Dim strRegisterName As String = drResults(i).Item("RegisterName")
                     Dim strFieldName As String = drResults(i).Item("FieldName")
                     Dim strSettingName As String = drResults(i).Item("SettingName")
                     Dim strSettingIndex As String = drResults(i).Item("SettingIndex")
@@ -1223,7 +1221,6 @@ Public Class clsParseFGSettings
                 For i As Integer = 0 To drResults.Count - 1
 
                     Dim strRegisterHex As String = drResults(i).Item("Register")
-                    Dim strRegisterName As String = drResults(i).Item("RegisterName")
                     Dim strFieldName As String = drResults(i).Item("FieldName")
                     Dim strSettingName As String = drResults(i).Item("SettingName")
                     Dim strSettingIndex As String = drResults(i).Item("SettingIndex")
@@ -1480,64 +1477,64 @@ Public Class clsParseFGSettings
             ' False. Without that, the dispatch and the wrappers would keep calling each other
             ' until the stack overflows.
             If boolPerformSpecialCaseCheck = True Then
-                Dim objReturnResult As String
-                objReturnResult = Nothing
+                Dim strSpecialCaseResult As String
+                strSpecialCaseResult = Nothing
 
                 'Determine whether the request is for Battery Temperature (Scratchpad)
                 'Determine whether the request is for Battery SOC (Scratchpad)
                 If intMEMIF_Type = FG_SRAM_OTP_SELECT.SRAM_SCRATCHPAD Then
                     ' Only the scratchpad registers listed here take the special route. Any other
-                    ' scratchpad register leaves objReturnResult as Nothing and falls through to
+                    ' scratchpad register leaves strSpecialCaseResult as Nothing and falls through to
                     ' the generic decode.
                     Dim eScratchpad As enumFG_MEMIF_SCRATCHPAD_REG = intRegisterEnumOffset
 
                     Select Case eScratchpad
                         Case enumFG_MEMIF_SCRATCHPAD_REG._B_TEMPERATURE
-                            objReturnResult = PM_FG_PARSE_B_TEMPERATURE(intRegisters, False)
+                            strSpecialCaseResult = PM_FG_PARSE_B_TEMPERATURE(intRegisters, False)
                         Case enumFG_MEMIF_SCRATCHPAD_REG._BATTERY_SOC
-                            objReturnResult = PM_FG_PARSE_BATTERY_SOC(intRegisters, False)
+                            strSpecialCaseResult = PM_FG_PARSE_BATTERY_SOC(intRegisters, False)
                         Case enumFG_MEMIF_SCRATCHPAD_REG._BID_DETECT_ADDITIONAL_CURRENT
-                            objReturnResult = CInt(PM_FG_PARSE_BID_DETECT_ADDITIONAL_CURRENT(intRegisters, False))
+                            strSpecialCaseResult = CInt(PM_FG_PARSE_BID_DETECT_ADDITIONAL_CURRENT(intRegisters, False))
                         Case enumFG_MEMIF_SCRATCHPAD_REG._BID_DETECT_VALUE
-                            objReturnResult = PM_FG_PARSE_BID_DETECT_VALUE(intRegisters, False)
+                            strSpecialCaseResult = PM_FG_PARSE_BID_DETECT_VALUE(intRegisters, False)
                         Case enumFG_MEMIF_SCRATCHPAD_REG._CC_SOC
-                            objReturnResult = PM_FG_PARSE_CC_SOC(intRegisters, False)
+                            strSpecialCaseResult = PM_FG_PARSE_CC_SOC(intRegisters, False)
                         Case enumFG_MEMIF_SCRATCHPAD_REG._CURRENT_SHADOW
-                            objReturnResult = PM_FG_PARSE_CURRENT_SHADOW(intRegisters, False)
+                            strSpecialCaseResult = PM_FG_PARSE_CURRENT_SHADOW(intRegisters, False)
                         Case enumFG_MEMIF_SCRATCHPAD_REG._IBATT_FILTERED
-                            objReturnResult = PM_FG_PARSE_IBATT_FILTERED(intRegisters, False)
+                            strSpecialCaseResult = PM_FG_PARSE_IBATT_FILTERED(intRegisters, False)
                         Case enumFG_MEMIF_SCRATCHPAD_REG._LATEST_TEMPERATURE
-                            objReturnResult = PM_FG_PARSE_LATEST_TEMPERATURE(intRegisters, False)
+                            strSpecialCaseResult = PM_FG_PARSE_LATEST_TEMPERATURE(intRegisters, False)
                         Case enumFG_MEMIF_SCRATCHPAD_REG._SOC_AUTORECHARGE_TEMP
-                            objReturnResult = PM_FG_PARSE_SOC_AUTORECHARGE_TEMP(intRegisters, False)
+                            strSpecialCaseResult = PM_FG_PARSE_SOC_AUTORECHARGE_TEMP(intRegisters, False)
                         Case enumFG_MEMIF_SCRATCHPAD_REG._SOC_CUTOFF
-                            objReturnResult = PM_FG_PARSE_SOC_CUTOFF(intRegisters, False)
+                            strSpecialCaseResult = PM_FG_PARSE_SOC_CUTOFF(intRegisters, False)
                         Case enumFG_MEMIF_SCRATCHPAD_REG._SOC_FULL
-                            objReturnResult = PM_FG_PARSE_SOC_FULL(intRegisters, False)
+                            strSpecialCaseResult = PM_FG_PARSE_SOC_FULL(intRegisters, False)
                         Case enumFG_MEMIF_SCRATCHPAD_REG._SOC_MONOTONIC
-                            objReturnResult = PM_FG_PARSE_SOC_MONOTONIC(intRegisters, False)
+                            strSpecialCaseResult = PM_FG_PARSE_SOC_MONOTONIC(intRegisters, False)
                         Case enumFG_MEMIF_SCRATCHPAD_REG._SOC_SYSTEM
-                            objReturnResult = PM_FG_PARSE_SOC_SYSTEM(intRegisters, False)
+                            strSpecialCaseResult = PM_FG_PARSE_SOC_SYSTEM(intRegisters, False)
                         Case enumFG_MEMIF_SCRATCHPAD_REG._V_CURRENT_PREDICTED
-                            objReturnResult = PM_FG_PARSE_V_CURRENT_PREDICTED(intRegisters, False)
+                            strSpecialCaseResult = PM_FG_PARSE_V_CURRENT_PREDICTED(intRegisters, False)
                         Case enumFG_MEMIF_SCRATCHPAD_REG._V_CUTOFF_PREDICTED
-                            objReturnResult = PM_FG_PARSE_V_CUTOFF_PREDICTED(intRegisters, False)
+                            strSpecialCaseResult = PM_FG_PARSE_V_CUTOFF_PREDICTED(intRegisters, False)
                         Case enumFG_MEMIF_SCRATCHPAD_REG._V_FULL_PREDICTED
-                            objReturnResult = PM_FG_PARSE_V_FULL_PREDICTED(intRegisters, False)
+                            strSpecialCaseResult = PM_FG_PARSE_V_FULL_PREDICTED(intRegisters, False)
                         Case enumFG_MEMIF_SCRATCHPAD_REG._VACT_INT_ERROR
-                            objReturnResult = PM_FG_PARSE_VACT_INT_ERROR(intRegisters, False)
+                            strSpecialCaseResult = PM_FG_PARSE_VACT_INT_ERROR(intRegisters, False)
                         Case enumFG_MEMIF_SCRATCHPAD_REG._VBATT_FILTERED
-                            objReturnResult = PM_FG_PARSE_VBATT_FILTERED(intRegisters, False)
+                            strSpecialCaseResult = PM_FG_PARSE_VBATT_FILTERED(intRegisters, False)
                         Case enumFG_MEMIF_SCRATCHPAD_REG._VOLTAGE_SHADOW
-                            objReturnResult = PM_FG_PARSE_VOLTAGE_SHADOW(intRegisters, False)
+                            strSpecialCaseResult = PM_FG_PARSE_VOLTAGE_SHADOW(intRegisters, False)
                         Case Else
                     End Select
 
                     ' A matched case always sets a string, so the method returns here. The
                     ' wrapper's scaling is final, and the adjustment at the end of this method is
                     ' not applied again at this level.
-                    If Nothing IsNot objReturnResult Then
-                        Return objReturnResult
+                    If Nothing IsNot strSpecialCaseResult Then
+                        Return strSpecialCaseResult
                     End If
                 End If
             End If
@@ -1654,14 +1651,11 @@ Public Class clsParseFGSettings
                 drResults = _dtOTP.Select(strFilter)
             End If
 
-            Dim strOldFieldName As String = ""
-
             ' The first row decides the kind of register: SettingIndex "-1" is a plain value, and
             ' anything else is an enumerated field. If the address has no rows, this index throws
             ' and the method returns "Error".
             If drResults(0).Item("SettingIndex") = "-1" Then
                 'simple case, get the hex object and look up the value
-                strOldFieldName = ""
 
                 'if setting index = -1 then it is a normal register, convert from hex to dec, then look up the value
                 Dim lngHex As Int64
@@ -1689,15 +1683,15 @@ Public Class clsParseFGSettings
                 'slightly more complicated case, need to parse out the bits manually and negotiate between two values
 
                 'setup default path
-                Dim stringFunctionName As String = ""
+                Dim stringFieldName As String = ""
 
-                'set the name for the correct field for the category of enumeration  - note this is not the real function name, just the part of it that needs to be tweaked between classes
+                'set the name for the correct field for the category of enumeration
                 If intSRAM_OTP = 0 Then
                     ' The member name is the XML RegisterName and FieldName joined by "_". Only
                     ' the name is used here, so a renamed member must still match the XML.
-                    stringFunctionName = System.Enum.GetName(GetType(SRAM_FIELD_NAMES), intFieldName)
+                    stringFieldName = System.Enum.GetName(GetType(SRAM_FIELD_NAMES), intFieldName)
                 ElseIf intSRAM_OTP = 1 Then
-                    stringFunctionName = System.Enum.GetName(GetType(OTP_FIELD_NAMES), intFieldName)
+                    stringFieldName = System.Enum.GetName(GetType(OTP_FIELD_NAMES), intFieldName)
                 End If
 
 
@@ -1728,22 +1722,22 @@ Public Class clsParseFGSettings
 
                 ' The trailing "_" leaves whole-register members unchanged, since nothing follows
                 ' the register name in them.
-                stringFunctionName = stringFunctionName.Replace(stringRegisterName & "_", "")
+                stringFieldName = stringFieldName.Replace(stringRegisterName & "_", "")
 
-                'now, use the function name to make the query string
+                'now, use the field name to make the query string
 
                 If intSRAM_OTP = 0 Then
-                    drResults = _dtSRAM.Select("RegisterNum=" & intAddressFromRegisterEnumOffset & " AND FieldName='" & stringFunctionName.ToString.ToUpper & "'")
+                    drResults = _dtSRAM.Select("RegisterNum=" & intAddressFromRegisterEnumOffset & " AND FieldName='" & stringFieldName.ToString.ToUpper & "'")
                 Else
 
 
                     ' In the OTP table, profile field names carry the same prefix, for example
                     ' "PROFILE1_OCV_TCOMP_EN_CH".
-                    drResults = _dtOTP.Select("RegisterNum=" & intAddressFromRegisterEnumOffset & " AND FieldName='" & stringProfilePrefix & stringFunctionName.ToString.ToUpper & "'")
+                    drResults = _dtOTP.Select("RegisterNum=" & intAddressFromRegisterEnumOffset & " AND FieldName='" & stringProfilePrefix & stringFieldName.ToString.ToUpper & "'")
                 End If
 
                 'OK, this is the odd case where the array value is not exactly equal to the enumeration
-                If stringProfilePrefix & stringRegisterName = stringFunctionName Then
+                If stringProfilePrefix & stringRegisterName = stringFieldName Then
                     ' The raw byte is returned as a decimal string, with no field lookup.
                     strReturn = intRegisterVals(intRegisterOffset)
                 Else
@@ -1909,13 +1903,13 @@ Public Class clsParseFGSettings
     ''' </summary>
     Public Function PM_FG_PARSE_BID_DETECT_ADDITIONAL_BATT_PERIPH_BATTERY_DETECTION_ERROR(values() As Integer, Optional echo As Boolean = False) As Boolean
         Dim oResult As Object
-        Dim dblResult As Integer
+        Dim intResult As Integer
         oResult = PM_PARSE_FG_SRAM_OTP(values, FG_SRAM_OTP_SELECT.SRAM_SCRATCHPAD, enumFG_MEMIF_SCRATCHPAD_REG._BID_DETECT_ADDITIONAL_STATUS_BID_UNKNOWN, False, SRAM_FIELD_NAMES.BID_DETECT_ADDITIONAL_STATUS_BID_UNKNOWN, False)
 
-        dblResult = PM_FG_PARSE_GetIntegerFromObject(oResult)
+        intResult = PM_FG_PARSE_GetIntegerFromObject(oResult)
 
         ' Any nonzero value, including the -99999 failure marker, gives True.
-        If dblResult = 0 Then
+        If intResult = 0 Then
             Return False
         Else
             Return True
@@ -1924,15 +1918,15 @@ Public Class clsParseFGSettings
 
     Public Function PM_FG_PARSE_BID_DETECT_ADDITIONAL_CURRENT(values() As Integer, Optional echo As Boolean = False) As enumFG_BID_DETECT_ADDITIONAL_CURRENT
         Dim oResult As Object
-        Dim dblResult As Integer
+        Dim intResult As Integer
         oResult = PM_PARSE_FG_SRAM_OTP(values, FG_SRAM_OTP_SELECT.SRAM_SCRATCHPAD, enumFG_MEMIF_SCRATCHPAD_REG._BID_DETECT_ADDITIONAL_CURRENT, False, SRAM_FIELD_NAMES.BID_DETECT_ADDITIONAL_CURRENT, False)
 
-        dblResult = PM_FG_PARSE_GetIntegerFromObject(oResult)
+        intResult = PM_FG_PARSE_GetIntegerFromObject(oResult)
 
         ' The enum ordinals 0 to 2 are the codes, so the value is returned directly. Anything
         ' else, including a failed parse, becomes _HIGH_CURRENT, which is also code 0.
-        If dblResult >= 0 And dblResult <= 2 Then
-            Return dblResult
+        If intResult >= 0 And intResult <= 2 Then
+            Return intResult
         Else
             Return enumFG_BID_DETECT_ADDITIONAL_CURRENT._HIGH_CURRENT
         End If
@@ -1968,9 +1962,9 @@ Public Class clsParseFGSettings
         Dim oResult As Object
         oResult = PM_PARSE_FG_SRAM_OTP(values, FG_SRAM_OTP_SELECT.SRAM_SCRATCHPAD, enumFG_MEMIF_SCRATCHPAD_REG._BID_DETECT_ADDITIONAL_STATUS_BID_SHORT, False, SRAM_FIELD_NAMES.BID_DETECT_ADDITIONAL_STATUS_BID_SHORT, False)
 
-        Dim dblResult As Integer
-        dblResult = PM_FG_PARSE_GetIntegerFromObject(oResult)
-        If dblResult = 0 Then
+        Dim intResult As Integer
+        intResult = PM_FG_PARSE_GetIntegerFromObject(oResult)
+        If intResult = 0 Then
             Return False
         Else
             Return True
@@ -1979,11 +1973,11 @@ Public Class clsParseFGSettings
 
     Public Function PM_FG_PARSE_BID_DETECT_ADDITIONAL_STATUS_BID_SMART(values() As Integer, Optional echo As Boolean = False) As Boolean
         Dim oResult As Object
-        Dim dblResult As Integer
+        Dim intResult As Integer
         oResult = PM_PARSE_FG_SRAM_OTP(values, FG_SRAM_OTP_SELECT.SRAM_SCRATCHPAD, enumFG_MEMIF_SCRATCHPAD_REG._BID_DETECT_ADDITIONAL_STATUS_BID_SMART, False, SRAM_FIELD_NAMES.BID_DETECT_ADDITIONAL_STATUS_BID_SMART, False)
 
-        dblResult = PM_FG_PARSE_GetIntegerFromObject(oResult)
-        If dblResult = 0 Then
+        intResult = PM_FG_PARSE_GetIntegerFromObject(oResult)
+        If intResult = 0 Then
             Return False
         Else
             Return True
@@ -1992,11 +1986,11 @@ Public Class clsParseFGSettings
 
     Public Function PM_FG_PARSE_BID_DETECT_ADDITIONAL_STATUS_BID_UNKNOWN(values() As Integer, Optional echo As Boolean = False) As Boolean
         Dim oResult As Object
-        Dim dblResult As Integer
+        Dim intResult As Integer
         oResult = PM_PARSE_FG_SRAM_OTP(values, FG_SRAM_OTP_SELECT.SRAM_SCRATCHPAD, enumFG_MEMIF_SCRATCHPAD_REG._BID_DETECT_ADDITIONAL_STATUS_BID_UNKNOWN, False, SRAM_FIELD_NAMES.BID_DETECT_ADDITIONAL_STATUS_BID_UNKNOWN, False)
 
-        dblResult = PM_FG_PARSE_GetIntegerFromObject(oResult)
-        If dblResult = 0 Then
+        intResult = PM_FG_PARSE_GetIntegerFromObject(oResult)
+        If intResult = 0 Then
             Return False
         Else
             Return True
@@ -2242,59 +2236,50 @@ Public Class clsParseFGSettings
         ' The strict less-than makes ties keep the lower code. If no code comes within 10.1 of the
         ' input, 0 is returned, so an input far above the 0.6226 maximum gives 0.
         Dim dMinDiff As Double = 10.1 'Minimum difference between the input value and the target iReturn value - easily beaten
-        Dim iMinReturn As Integer = 0
-        Dim ix As Integer = 0
-        For iLoop As Integer = 0 To 255
+        For ix As Integer = 0 To 255
             If Math.Abs(PM_FG_CONVERT_FROM_BCURRDIFF8B(ix) - dVal) < dMinDiff Then
                 dMinDiff = Math.Abs(PM_FG_CONVERT_FROM_BCURRDIFF8B(ix) - dVal)
-                iMinReturn = ix
+                iReturn = ix
             End If
-            ix = ix + 1
         Next
 
-        Return iMinReturn
+        Return iReturn
     End Function
 
     Public Function PM_FG_CONVERT_TO_SOC24(dVal As Double) As Integer
-        Dim dReturn As Integer
+        Dim iReturn As Integer
         ' Takes a percentage from 0 to 100 and truncates down. For example, 50 gives
         ' Int(8388607.5) = 8388607.
-        dReturn = Int(dVal / (100 / (2 ^ 24 - 1)))
-        Return dReturn
+        iReturn = Int(dVal / (100 / (2 ^ 24 - 1)))
+        Return iReturn
     End Function
 
     Public Function PM_FG_CONVERT_HALF_TO_INTEGER_BRUTE_FORCE(dVal As Double) As Integer
         'Brute-force the closest match for a half-precision floating point value to a 16-bit binary value
         Dim iReturn As Integer = 0
         Dim dMinDiff As Double = 10.1 'Minimum difference between the input value and the target iReturn value - easily beaten
-        Dim iMinReturn As Integer = 0
-        Dim ix As Integer = 0
         ' Checks all 65536 codes and converts each one twice, which makes it slow inside a loop. A
         ' negative input is matched through the sign bit.
-        For iLoop As Integer = 0 To 65535
+        For ix As Integer = 0 To 65535
             If Math.Abs(PM_FG_CONVERT_FROM_HALF(ix) - dVal) < dMinDiff Then
                 dMinDiff = Math.Abs(PM_FG_CONVERT_FROM_HALF(ix) - dVal)
-                iMinReturn = ix
+                iReturn = ix
             End If
-            ix = ix + 1
         Next
-        Return iMinReturn
+        Return iReturn
     End Function
 
     Public Function PM_FG_CONVERT_TO_BCURRBCLTH8B_BRUTE_FORCE(dVal As Double) As Integer
         'Brute-force the closest match for a floating point current value to a binary-magnitude value
         Dim iReturn As Integer = 0
         Dim dMinDiff As Double = 10.1 'Minimum difference between the input value and the target iReturn value - easily beaten
-        Dim iMinReturn As Integer = 0
-        Dim ix As Integer = 0
-        For iLoop As Integer = 0 To 255
+        For ix As Integer = 0 To 255
             If Math.Abs(PM_FG_CONVERT_FROM_BCURRBCLTH8B(ix) - dVal) < dMinDiff Then
                 dMinDiff = Math.Abs(PM_FG_CONVERT_FROM_BCURRBCLTH8B(ix) - dVal)
-                iMinReturn = ix
+                iReturn = ix
             End If
-            ix = ix + 1
         Next
-        Return iMinReturn
+        Return iReturn
     End Function
 
     Public Function PM_FG_CONVERT_FROM_BCURRBCLTH8B(iVal As Integer) As Double
@@ -2317,32 +2302,26 @@ Public Class clsParseFGSettings
         'Brute-force the closest match for a floating point % value to an 8-bit fraction
         Dim iReturn As Integer = 0
         Dim dMinDiff As Double = 10.1 'Minimum difference between the input value and the target iReturn value - easily beaten
-        Dim iMinReturn As Integer = 0
-        Dim ix As Integer = 0
-        For iLoop As Integer = 0 To 255
+        For ix As Integer = 0 To 255
             If Math.Abs(PM_FG_CONVERT_FROM_SOC8(ix) - dVal) < dMinDiff Then
                 dMinDiff = Math.Abs(PM_FG_CONVERT_FROM_SOC8(ix) - dVal)
-                iMinReturn = ix
+                iReturn = ix
             End If
-            ix = ix + 1
         Next
-        Return iMinReturn
+        Return iReturn
     End Function
     Public Function PM_FG_CONVERT_TO_VOLTAGE_BRUTE_FORCE(dVal As Double) As Integer
         'Brute-force the closest match for a floating point voltage value to a 16-bit fraction
         Dim iReturn As Integer = 0
         Dim dMinDiff As Double = 10.1 'Minimum difference between the input value and the target iReturn value - easily beaten
-        Dim iMinReturn As Integer = 0
-        Dim ix As Integer = 0
         ' Only 0 to 0x7FFF is searched, because the decode clamps everything above that to 0x7FFF.
-        For iLoop As Integer = 0 To 2 ^ 15 - 1
+        For ix As Integer = 0 To 2 ^ 15 - 1
             If Math.Abs(PM_FG_CONVERT_FROM_VOLTAGE(ix) - dVal) < dMinDiff Then
                 dMinDiff = Math.Abs(PM_FG_CONVERT_FROM_VOLTAGE(ix) - dVal)
-                iMinReturn = ix
+                iReturn = ix
             End If
-            ix = ix + 1
         Next
-        Return iMinReturn
+        Return iReturn
     End Function
 #End Region
 

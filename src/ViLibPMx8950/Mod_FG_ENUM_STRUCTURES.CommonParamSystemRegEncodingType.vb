@@ -1,5 +1,3 @@
-Imports FGEncoding8950.ViLibPMx8950.Mod_FG_ENUM_STRUCTURES
-
 Namespace ViLibPMx8950
 Partial Public Module Mod_FG_ENUM_STRUCTURES
 
