@@ -23,7 +23,7 @@ Public Class clsHalfEncodingSearch
     Private Sub PopulateList()
 
         Dim objParser As clsFGEncoding = clsFGEncoding.GetFGEncoding
-        Dim byDummy(1) As Byte
+        Dim byCode(1) As Byte
         Dim iEncHelper As clsBadgerIF.IEncodingDataType
         iEncHelper = objParser.ReturnDataTypeObject(clsFGEncoding.DataType.HALF)
 
@@ -37,9 +37,9 @@ Public Class clsHalfEncodingSearch
         ' at index 517, so the index is the code.
         For i As Integer = 0 To 255
             For k As Integer = 0 To 255
-                byDummy(0) = CByte(k)
-                byDummy(1) = CByte(i)
-                dblVariable = iEncHelper.GetValue(byDummy)
+                byCode(0) = CByte(k)
+                byCode(1) = CByte(i)
+                dblVariable = iEncHelper.GetValue(byCode)
                 lstHalfValues.Add(dblVariable)
                 lstHalfValuesSorted.Add(dblVariable)
             Next

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Jobs 1 to 4, 13 and 14: decoding, encoding, formatting, the half table, bit fields and the
+''' The encodings: decoding, encoding, formatting, the half table, bit fields and the
 ''' code/value conversions, through the objects a caller gets from the library.
 ''' </summary>
 Public Class EncodingTests
@@ -14,7 +14,7 @@ Public Class EncodingTests
         Return CType(_enc.ReturnDataTypeObject(dt), clsBadgerIF.IEncodingDataType).GetValue(bytes)
     End Function
 
-    ' Job 1: each encoding class decodes through the object ReturnDataTypeObject hands out.
+    ' Each encoding class decodes through the object ReturnDataTypeObject hands out.
     <Theory>
     <InlineData(DT.SOC8, New Byte() {255}, 100.0)>
     <InlineData(DT.SOC16, New Byte() {&HFF, &HFF}, 100.0)>
@@ -56,7 +56,7 @@ Public Class EncodingTests
         Assert.Null(_enc.ReturnDataTypeObject(DT.NONE))
     End Sub
 
-    ' Job 2: a value encodes to the code that decodes back to it.
+    ' A value encodes to the code that decodes back to it.
     <Theory>
     <InlineData(DT.SOC8, 100.0, 255)>
     <InlineData(DT.VOLTAGE, 2.5, &H4000)>
@@ -98,7 +98,7 @@ Public Class EncodingTests
         Assert.Throws(Of OverflowException)(Function() half.Double2Half(0))
     End Sub
 
-    ' Job 3: a code formats as text with and without its unit.
+    ' A code formats as text with and without its unit.
     <Fact>
     Public Sub Format_GivesValueWithAndWithoutUnit()
         Assert.Equal(New String() {"297.000K", "297.000"}, _enc.GetValueGeneric(DT.BTEMP16B, &H1290))
@@ -118,7 +118,7 @@ Public Class EncodingTests
         Assert.Equal(0, _enc(DT.NONE))
     End Sub
 
-    ' Job 4: the half table finds the nearest code and steps through values in order.
+    ' The half table finds the nearest code and steps through values in order.
     <Fact>
     Public Sub Search_FindsTheNearestHalfCode()
         Dim search = clsHalfEncodingSearch.GetEncodingSearch
@@ -143,7 +143,7 @@ Public Class EncodingTests
         Assert.Equal(&H73FFL, search.IncrementDecrement(&H7800, -1, DT.HALF))
     End Sub
 
-    ' Job 13: a bit field is cut out of the byte; a geometry that does not fit gives a negative code.
+    ' A bit field is cut out of the byte; a geometry that does not fit gives a negative code.
     <Fact>
     Public Sub GetIndex_ExtractsTheFieldOrFlagsTheGeometry()
         Dim parser As New clsParseFGSettings
@@ -156,7 +156,7 @@ Public Class EncodingTests
         Assert.Equal(-5, parser.GetIndex(&HB4, 2, 4))
     End Sub
 
-    ' Job 14: codes convert to values, and the brute-force inverses find the code again.
+    ' Codes convert to values, and the brute-force inverses find the code again.
     <Fact>
     Public Sub Convert_CodesAndValuesBothWays()
         Dim parser As New clsParseFGSettings

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Jobs 5 to 12 and 15: the shipped register definitions, loaded the way a caller starts the
+''' The parser: the shipped register definitions, loaded the way a caller starts the
 ''' library, and dumps that the tests make.
 ''' </summary>
 Public Class ParserTests
@@ -85,7 +85,7 @@ Public Class ParserTests
         Next
     End Sub
 
-    ' Job 5: the start loads both tables, with the numeric columns the lookups filter on.
+    ' The start loads both tables, with the numeric columns the lookups filter on.
     <Fact>
     Public Sub Load_ReadsBothDefinitionFiles()
         Assert.True(_parser.dtFGSRAMSettings.Rows.Count > 0)
@@ -97,7 +97,7 @@ Public Class ParserTests
         Assert.Equal(_parser.dtFGOTPSettings.Rows.Count, own.dtFGOTPSettings.Rows.Count)
     End Sub
 
-    ' Job 6: one register's value text, found by address, name or both.
+    ' One register's value text, found by address, name or both.
     <Fact>
     Public Sub Lookup_GivesTheRegisterValueText()
         Dim cutoff = CInt(enumFG_MEMIF_SYSTEM_REG_ADDR._CUTOFF_VOLTAGE)
@@ -110,7 +110,7 @@ Public Class ParserTests
         Assert.Equal("1", _parser.GetValueFromRegisterNum(enumFG_MEMIF_SYSTEM_REG_ADDR._SYS_CFG_2, &H1, 0))
     End Sub
 
-    ' Job 7: a value turns into the hex code of the named encoding, padded to its width.
+    ' A value turns into the hex code of the named encoding, padded to its width.
     <Fact>
     Public Sub Encode_GivesTheHexCodeOfANamedEncoding()
         Assert.Equal("4000", _parser.GetHexFromValue("VOLTAGE", 2.5))
@@ -121,7 +121,7 @@ Public Class ParserTests
         Assert.Equal("FFFFFFFFFFFFFFFF", _parser.GetHexFromValue("NO_SUCH_TYPE", 1.0))
     End Sub
 
-    ' Job 8: every definition row in an address range, enumerated options included.
+    ' Every definition row in an address range, enumerated options included.
     <Fact>
     Public Sub List_GivesTheDefinitionsInARange()
         Dim cutoff = CInt(enumFG_MEMIF_SYSTEM_REG_ADDR._CUTOFF_VOLTAGE)
@@ -131,7 +131,7 @@ Public Class ParserTests
         Assert.Empty(_parser.GetHumanReadableValuesTest(&H300, &H3FF, 1))
     End Sub
 
-    ' Job 9: a dump of hex strings turns into one row per value and per enumerated field.
+    ' A dump of hex strings turns into one row per value and per enumerated field.
     <Fact>
     Public Sub Rows_FromAHexStringDump()
         Dim dump = Enumerable.Repeat("00", 192).ToArray()
@@ -145,7 +145,7 @@ Public Class ParserTests
         Assert.Contains("1D3, CHK_FSM_HALTED, 2, 0", rows)
     End Sub
 
-    ' Job 10: an integer dump of an SRAM or OTP region turns into rows, in plain address order.
+    ' An integer dump of an SRAM or OTP region turns into rows, in plain address order.
     <Fact>
     Public Sub Rows_FromAnIntegerDump()
         Dim sram(191) As Integer
@@ -156,7 +156,7 @@ Public Class ParserTests
         Assert.Contains("C, VOLTAGE, 4000, 2.50000000V", _parser.GetHumanReadableValues_Integer(otp, SEL.OTP_SYSTEM))
     End Sub
 
-    ' Job 11: one register of a dump, read by its enum, through each kind of region.
+    ' One register of a dump, read by its enum, through each kind of region.
     <Fact>
     Public Sub Parse_ReadsARegisterOfEachRegion()
         Dim sys(191) As Integer
@@ -208,7 +208,7 @@ Public Class ParserTests
         Assert.Equal("1", _parser.PM_PARSE_FG_SRAM_OTP(scratch, SEL.SRAM_SCRATCHPAD, enumFG_MEMIF_SCRATCHPAD_REG._SOC_SYSTEM, True))
     End Sub
 
-    ' Job 12: each scratchpad reading returns what its register holds.
+    ' Each scratchpad reading returns what its register holds.
     <Fact>
     Public Sub Readings_ReturnWhatTheScratchpadHolds()
         Dim d(191) As Integer
@@ -262,7 +262,7 @@ Public Class ParserTests
         Assert.Equal(clsParseFGSettings.enumFG_RESTORE_BATTERY_INFO_STATUS_BATTERY_ID._PROFILE_3, _parser.PM_FG_PARSE_RESTORE_BATTERY_INFO_STATUS_BATTERY_ID(d))
     End Sub
 
-    ' Job 15: the collected field names are printed where a debug build writes.
+    ' The collected field names are printed where a debug build writes.
     <Fact>
     Public Sub FieldNames_ArePrintedInADebugBuild()
         Dim output As New StringWriter
