@@ -2186,7 +2186,7 @@ Public Class clsFGEncoding
             ' Decoded as HalfEncoding, so 00 7A reads 1.5 ohms.
             Dim halfObj As New clsFGEncoding.HalfEncoding
             dblResult = halfObj.GetValue(bytes)
-            Return (dblResult * 1)
+            Return dblResult
         End Function
 
 
@@ -2804,7 +2804,7 @@ Public Class clsFGEncoding
 
             Dim objHalf As New clsFGEncoding.HalfEncoding
             Dim bytHalf(1) As Byte
-            Dim intTemp As Integer
+            Dim intBIDCount As Integer
 
             bytHalf(0) = bytHalfByte0
             bytHalf(1) = bytHalfByte1
@@ -2814,8 +2814,8 @@ Public Class clsFGEncoding
             _bytBIDRange = bytBIDRange
 
             'Calculate the Output Value
-            intTemp = CInt(_dblHalfValue * _bytBIDRange)
-            GetValue = intTemp * _dblBIDLSB
+            intBIDCount = CInt(_dblHalfValue * _bytBIDRange)
+            GetValue = intBIDCount * _dblBIDLSB
 
         End Function
 
